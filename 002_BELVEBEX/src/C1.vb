@@ -774,7 +774,7 @@ Public Class C1
                 Try
                     ' Opening the file only tests that it can be read; a file that fails is
                     ' left out of the table.
-                    File_Reader = File.OpenText(Pfad_ResuEx & "Katalog\" & Dirname & "\" & BildInfo(File_x).ToString)
+                    File_Reader = File.OpenText(Pfad_ResuEx & "Katalog\" & Dirname & "\" & BildInfo(File_x).Name)
                     Tmp2 = BildInfo(File_x).Name
                     File_Reader.Close()
                 Catch myException2
@@ -1862,7 +1862,7 @@ closlp:
         If BildInfo.Length = 0 Then Exit Sub
 
         For x = 0 To BildInfo.Length - 1
-            ZielDat = Pfad_ResuEx & "Temp" & "\" & BildInfo(x).ToString
+            ZielDat = Pfad_ResuEx & "Temp" & "\" & BildInfo(x).Name
             Try
                 If System.IO.File.Exists(ZielDat) = True Then
                     My.Computer.FileSystem.DeleteFile(ZielDat)

@@ -767,7 +767,7 @@ TestKopie:
         g.DrawImage(Bildspeicher, 0, 0, New Rectangle(23, 23, 300, 300), GraphicsUnit.Pixel)
 
     End Sub
-    Private Sub P06_ZielAuswahlKorrigieren(ByRef z As String)
+    Friend Sub P06_ZielAuswahlKorrigieren(ByRef z As String)
         '   nicht gewünschte Blanks entfernen
         Dim x As String = Space(Len(z))
         Dim i, j As Short

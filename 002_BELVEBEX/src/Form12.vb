@@ -1022,7 +1022,7 @@ Fehler: BildBetr = "Dieses Verzeichnis ist nicht vorhanden, leer, oder es befind
         ' leaf paths clears KzFehler.
         For Zaehler1 = 0 To 161
 
-            If Trim(KatVergl) = Trim(C1.Pfad_Katalog(Zaehler1)) Then
+            If Strings.Trim(KatVergl) = Strings.Trim(C1.Pfad_Katalog(Zaehler1)) Then
                 KzFehler = False
             End If
 

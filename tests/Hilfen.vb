@@ -1,0 +1,154 @@
+Imports System.Linq
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' A catalogue folder with the data shipped beside BELVEBEX.exe and a copy of the stand-in EEP
+''' installation, set into C1's fields as P01 and Form1 set them.
+''' </summary>
+Friend Module Umgebung
+    Friend Ordner As String
+
+    Friend Sub Anlegen()
+        Dim Basis As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "/"
+        Ordner = Path.Combine(Path.GetTempPath(), "belvebex-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Ordner, "Einstellungen"))
+        Directory.CreateDirectory(Path.Combine(Ordner, "Katalog"))
+        For Each Datei As String In {"Einstellungen/Parameter.txt", "ModZuord.txt", "FS_Setup_BELVEBEX.txt"}
+            File.Copy(Path.Combine(Basis, Datei), Path.Combine(Ordner, Datei))
+        Next
+        For Each Datei As String In Directory.GetFiles(Path.Combine(Basis, "EEP"), "*", SearchOption.AllDirectories)
+            Dim Ziel As String = Path.Combine(Ordner, Datei.Substring(Basis.Length))
+            Directory.CreateDirectory(Path.GetDirectoryName(Ziel))
+            File.Copy(Datei, Ziel)
+        Next
+        ' As P01 sets them: the start folder and the registry's ResBase with a backslash.
+        Pfad_ResuEx = Ordner & "\"
+        Pfad_EEP = Path.Combine(Ordner, "EEP", "Resourcen") & "\"
+        Pfad_EEP_Unp = Path.Combine(Ordner, "EEP", "Resourcen") & ".Unp\"
+        ' As P01 reads them from the shipped Parameter.txt.
+        BildFormat = ".png" : KzAusschl1 = True : KzAusschl2 = True : KzModGrp = True
+        KzSleep1 = 0 : KzSleep2 = 0 : Bildausschnitt = 0
+        ' Counters that P07 and the forms keep across calls in one process.
+        MoZu_Ind = 0 : UebSchr_Ind = 0 : ZiOrd_Ind = 0 : Bild_Ind = 0 : BildPfad = Nothing
+        KzFehler = False : KzAbbruch = False : Edit_KzAend = False
+        KzForm14Global = False : KzZuordFehl = False
+        Pfad_PDF = "Reader"
+    End Sub
+
+    ''' <summary>
+    ''' Form1 after its start-up routine, with the handles of its controls but not shown: showing
+    ''' it runs Load, that is the licence check.
+    ''' </summary>
+    Friend Function Startfenster() As Form1
+        Dim Fenster As New Form1
+        Fenster.P01_StartAbschliessen()
+        Dim Griffe = {Fenster.Handle, Fenster.TreeView1.Handle, Fenster.ListView1.Handle}
+        Return Fenster
+    End Function
+
+    Friend Function Katalog(ByVal Blatt As String) As String
+        Return Path.Combine(Ordner, "Katalog", Blatt.Replace("\", "/"))
+    End Function
+
+    ''' <summary>A catalogue picture of one colour, 100 x 100 as the program saves them.</summary>
+    Friend Sub Bild(ByVal Blatt As String, ByVal Name As String, ByVal Farbe As Color)
+        Directory.CreateDirectory(Katalog(Blatt))
+        Using b As New Bitmap(100, 100)
+            Using g As Graphics = Graphics.FromImage(b)
+                g.Clear(Farbe)
+            End Using
+            b.Save(Path.Combine(Katalog(Blatt), Name), Imaging.ImageFormat.Png)
+        End Using
+    End Sub
+
+    Friend Function Farbe(ByVal Datei As String) As Color
+        Using b As New Bitmap(Datei)
+            Return b.GetPixel(b.Width \ 2, b.Height \ 2)
+        End Using
+    End Function
+End Module
+
+''' <summary>
+''' Answers the modal windows that the code under test opens, in the order queued, from a timer on
+''' the test's thread. Message boxes are noted and closed. A window left unanswered for 20 s is
+''' closed, so a wrong path fails instead of hanging.
+''' </summary>
+Friend Class Dialoge
+    Implements IDisposable
+
+    Private WithEvents Uhr As New Timer With {.Interval = 100}
+    Private ReadOnly Antworten As New Queue(Of Action(Of Form))
+    Private ReadOnly Erwartet As New Queue(Of String)
+    Private Seit As Date = Date.MaxValue
+    Friend ReadOnly Meldungen As New List(Of String)
+    Friend ReadOnly Offen As New List(Of String)
+
+    Friend Sub New()
+        Uhr.Start()
+    End Sub
+
+    ''' <summary>Queues an answer for the next modal window whose type name is Typ.</summary>
+    Friend Sub Antworte(ByVal Typ As String, ByVal Aktion As Action(Of Form))
+        Erwartet.Enqueue(Typ)
+        Antworten.Enqueue(Aktion)
+    End Sub
+
+    Private Sub Uhr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Uhr.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If Not f.Visible Or Not f.Modal Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Meldungen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = DialogResult.OK
+                Return
+            End If
+            If Erwartet.Count > 0 AndAlso f.GetType().Name = Erwartet.Peek() Then
+                Erwartet.Dequeue()
+                Seit = Date.MaxValue
+                Antworten.Dequeue()(f)
+                Return
+            End If
+            If Seit = Date.MaxValue Then Seit = Now
+            If (Now - Seit).TotalSeconds > 20 Then
+                Offen.Add(f.GetType().Name & " " & f.Text)
+                Seit = Date.MaxValue
+                f.Close()
+            End If
+            Return
+        Next
+    End Sub
+
+    Friend Sub Dispose() Implements IDisposable.Dispose
+        Uhr.Dispose()
+        Assert.Empty(Offen)
+        Assert.Empty(Erwartet)
+    End Sub
+End Class
+
+Friend Module Bedienung
+    ''' <summary>The button of a window (also of Mono's own dialogs) with that text.</summary>
+    Friend Function Knopf(ByVal c As Control, ByVal Text As String) As Button
+        For Each k As Control In c.Controls
+            If TypeOf k Is Button AndAlso k.Text = Text Then Return CType(k, Button)
+            Dim Treffer As Button = Knopf(k, Text)
+            If Treffer IsNot Nothing Then Return Treffer
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Answers Mono's folder dialog with a folder, as a user picks it.</summary>
+    Friend Function Ordnerwahl(ByVal Dialog As FolderBrowserDialog, ByVal Pfad As String) As Action(Of Form)
+        Return Sub(f)
+                   Dialog.SelectedPath = Pfad
+                   Knopf(f, "OK").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Answers Mono's file dialog with a file name typed into its name box.</summary>
+    Friend Function Dateiwahl(ByVal Pfad As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Pfad
+                   Knopf(f, "Open").PerformClick()
+               End Sub
+    End Function
+End Module
