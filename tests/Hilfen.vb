@@ -95,7 +95,8 @@ Friend Class Dialoge
     End Sub
 
     Private Sub Uhr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Uhr.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+        ' The window opened last is the one that waits for an answer.
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToArray()
             If Not f.Visible Or Not f.Modal Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
                 Meldungen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
@@ -105,7 +106,10 @@ Friend Class Dialoge
             If Erwartet.Count > 0 AndAlso f.GetType().Name = Erwartet.Peek() Then
                 Erwartet.Dequeue()
                 Seit = Date.MaxValue
-                Antworten.Dequeue()(f)
+                ' Run from the window's queue, not in the tick, so the timer keeps ticking while
+                ' the answer opens further windows.
+                Dim Aktion As Action(Of Form) = Antworten.Dequeue()
+                f.BeginInvoke(Sub() Aktion(f))
                 Return
             End If
             If Seit = Date.MaxValue Then Seit = Now
@@ -131,6 +135,30 @@ Friend Module Bedienung
         For Each k As Control In c.Controls
             If TypeOf k Is Button AndAlso k.Text = Text Then Return CType(k, Button)
             Dim Treffer As Button = Knopf(k, Text)
+            If Treffer IsNot Nothing Then Return Treffer
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' A click on a button of the start window, which the tests do not show (showing it runs the
+    ''' licence check), so PerformClick would ignore it.
+    ''' </summary>
+    Friend Sub Klick(ByVal b As Button)
+        Assert.True(b.Enabled)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A move of the slider by the user, which raises Scroll.</summary>
+    Friend Sub Schieben(ByVal t As TrackBar, ByVal Wert As Integer)
+        t.Value = Wert
+        GetType(TrackBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {EventArgs.Empty})
+    End Sub
+
+    Friend Function Knoten(ByVal Baum As TreeNodeCollection, ByVal Pfad As String) As TreeNode
+        For Each k As TreeNode In Baum
+            If CStr(k.Tag) = Pfad Then Return k
+            Dim Treffer As TreeNode = Knoten(k.Nodes, Pfad)
             If Treffer IsNot Nothing Then Return Treffer
         Next
         Return Nothing

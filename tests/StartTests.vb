@@ -1,3 +1,5 @@
+Imports System.Linq
+
 Public Class StartTests
 
     <Fact>
@@ -17,6 +19,59 @@ Public Class StartTests
         Assert.Equal("Rollmaterial\Schifffahrt\Sonstige", Pfad_Katalog(161))
         Assert.Equal(162, Pfad_Katalog.Length)
         Assert.Empty(Directory.GetFiles(Path.Combine(Ordner, "Temp")))
+    End Sub
+
+    <Fact>
+    Public Sub Browser_zeigt_Ordnerbilder_und_Form10_schreibt_das_bearbeitete_Bild_zurueck()
+        Umgebung.Anlegen()
+        Bild("Signale\Lichtsignale", "Hp0.png", Color.FromArgb(100, 100, 100))
+        Bild("Signale\Lichtsignale", "Hp1.png", Color.FromArgb(100, 100, 100))
+        Dim Fenster As Form1 = Startfenster()
+        Fenster.TreeView1.SelectedNode = Knoten(Fenster.TreeView1.Nodes, "Signale\Lichtsignale")
+        Assert.Equal(Pfad_ResuEx & "Katalog\Signale\Lichtsignale\", BildPfad)
+        Assert.Equal({"Hp0", "Hp1"}, Fenster.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Using d As New Dialoge
+            d.Antworte("Form10", Sub(f)
+                                     Dim Bearbeitung As Form10 = CType(f, Form10)
+                                     Assert.Equal("Hp1", Bearbeitung.Label1.Text)
+                                     Bearbeitung.Button3.PerformClick()
+                                     Schieben(Bearbeitung.TrackBar1, 6)
+                                     Bearbeitung.Button10.PerformClick()
+                                     Bearbeitung.Button4.PerformClick()
+                                     Bearbeitung.Button5.PerformClick()
+                                 End Sub)
+            Fenster.ListView1.Items(1).Selected = True
+        End Using
+        Assert.Equal(1, Edit_Bild + Edit_Seite * 55)
+        Assert.Equal(Color.FromArgb(110, 110, 110).ToArgb(), Farbe(Path.Combine(Katalog("Signale\Lichtsignale"), "Hp1.png")).ToArgb())
+        Assert.Equal(Color.FromArgb(100, 100, 100).ToArgb(), Farbe(Path.Combine(Katalog("Signale\Lichtsignale"), "Hp0.png")).ToArgb())
+        Assert.Equal(2, Fenster.ListView1.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Form13_setzt_den_gewaehlten_Ordner_zurueck_und_der_Browser_zeigt_ihn_wieder()
+        Umgebung.Anlegen()
+        Bild("Signale\Lichtsignale", "Eigenes.png", Color.Red)
+        Bild("Signale\Lichtsignale", "Standard.png", Color.Blue)
+        File.Move(Path.Combine(Katalog("Signale\Lichtsignale"), "Standard.png"), Path.Combine(Katalog("Signale\Lichtsignale"), "Standard.Rsx"))
+        Dim Fenster As Form1 = Startfenster()
+        Fenster.TreeView1.SelectedNode = Knoten(Fenster.TreeView1.Nodes, "Signale\Ampeln")
+        Using d As New Dialoge
+            d.Antworte("Form13", Sub(f)
+                                     Dim Zuruecksetzen As Form13 = CType(f, Form13)
+                                     d.Antworte("DialogForm", Ordnerwahl(Zuruecksetzen.FolderBrowserDialog1, Katalog("Signale\Lichtsignale")))
+                                     Zuruecksetzen.Button1.PerformClick()
+                                     Zuruecksetzen.Button2.PerformClick()
+                                     Assert.Equal("00001", Zuruecksetzen.Label1.Text)
+                                     Zuruecksetzen.Button3.PerformClick()
+                                 End Sub)
+            Klick(Fenster.Button5)
+        End Using
+        Assert.Equal({"Standard.Rsx"}, Directory.GetFiles(Katalog("Signale\Lichtsignale")).Select(Function(p) Path.GetFileName(p)))
+        Assert.Equal("Signale", Form1.KatGr1)
+        Assert.Equal("Lichtsignale", Form1.KatGr2)
+        Assert.Same(Knoten(Fenster.TreeView1.Nodes, "Signale\Lichtsignale"), Fenster.TreeView1.SelectedNode)
+        Assert.Equal({"Standard"}, Fenster.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
     End Sub
 
 End Class

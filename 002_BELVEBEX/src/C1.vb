@@ -877,7 +877,7 @@ REDU1:
         Next
         Call P96_BlanksEntfernen(SuchName, Tmp0)
         SuchName = Tmp0
-        ' Tables with ObGrenze 0 to 3 are settled by direct comparison with entries 1 to
+        ' Tables with ObGrenze 0 to 3 are settled by direct comparison with entries 0 to
         ' ObGrenze instead of bisection.
         ObGrenze = BldTab_Ind - 1
 
@@ -889,11 +889,11 @@ REDU1:
         Schritt = SuchIndex
         Do
             If ObGrenze = 0 Then
-                Rc = False
+                Rc = (SuchName = BldTab(0))
                 Exit Do
 
             ElseIf ObGrenze = 1 Then
-                If SuchName = BldTab(1) Then
+                If SuchName = BldTab(0) Or SuchName = BldTab(1) Then
                     Rc = True
                     Exit Do
                 Else
@@ -902,7 +902,7 @@ REDU1:
                 End If
 
             ElseIf ObGrenze = 2 Then
-                If SuchName = BldTab(1) Or SuchName = BldTab(2) Then
+                If SuchName = BldTab(0) Or SuchName = BldTab(1) Or SuchName = BldTab(2) Then
                     Rc = True
                     Exit Do
                 Else
@@ -911,7 +911,7 @@ REDU1:
                 End If
 
             ElseIf ObGrenze = 3 Then
-                If SuchName = BldTab(1) Or SuchName = BldTab(2) Or SuchName = BldTab(3) Then
+                If SuchName = BldTab(0) Or SuchName = BldTab(1) Or SuchName = BldTab(2) Or SuchName = BldTab(3) Then
                     Rc = True
                     Exit Do
                 Else

@@ -334,7 +334,7 @@ Datenübertragung_abgeschlossen:
         '   das Bild exportieren
         Dim DSNameQ, DSPfadZ As String '   Quell- und Zielordner
         If Edit_Funkt = 1 Then
-            DSNameQ = Pfad_ResuEx & "Export\" & BiNa & BildFormat
+            DSNameQ = Pfad_ResuEx & "Export\" & BiNa
         Else
             DSNameQ = Pfad_ResuEx & "Export\" & BiNa
         End If

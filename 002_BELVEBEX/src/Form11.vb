@@ -246,7 +246,7 @@ Public Class Form11
 
         Dim ZLese As Short
         If Me.OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            EEP_Auswahlpfad = Me.OpenFileDialog1.FileName
+            EEP_Auswahlpfad = Me.OpenFileDialog1.FileName.Replace("/", "\")
             ' Records the position of the last backslash seen before ".3dm", and the model name is
             ' the text between them. For "C:\A\Lok.3dm" the last backslash is at 5 and ".3dm" at
             ' 9, giving Mid$(path, 6, 3) = "Lok". If ".3dm" is not found, EEP_ModellName keeps its
@@ -279,7 +279,7 @@ Public Class Form11
 
         Dim ZLese As Short
         If Me.OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            EEP_Auswahlpfad = Me.OpenFileDialog1.FileName
+            EEP_Auswahlpfad = Me.OpenFileDialog1.FileName.Replace("/", "\")
             For ZLese = 1 To CShort(Len(EEP_Auswahlpfad))
                 If Mid$(EEP_Auswahlpfad, ZLese, 1) = "\" Then
                     PtPos = ZLese

@@ -255,7 +255,7 @@ Public Class Form12 ' UserModelle
         FolderBrowserDialog1.InitializeLifetimeService()
 
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            C1.EEP_ModellOrdner = FolderBrowserDialog1.SelectedPath
+            C1.EEP_ModellOrdner = FolderBrowserDialog1.SelectedPath.Replace("/", "\")
         Else
             KzFehler = True
             GoTo 99
@@ -291,7 +291,7 @@ Public Class Form12 ' UserModelle
         FolderBrowserDialog1.InitializeLifetimeService()
 
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            C1.ResuEx_ModellOrdner = FolderBrowserDialog1.SelectedPath
+            C1.ResuEx_ModellOrdner = FolderBrowserDialog1.SelectedPath.Replace("/", "\")
         Else
             KzFehler = True
             GoTo 99

@@ -24,7 +24,7 @@ Public Class Form13
         FolderBrowserDialog1.SelectedPath = Pfad_ResuEx & "Katalog"
         FolderBrowserDialog1.InitializeLifetimeService()
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ResuEx_ModellOrdner = FolderBrowserDialog1.SelectedPath
+            ResuEx_ModellOrdner = FolderBrowserDialog1.SelectedPath.Replace("/", "\")
         Else : Return
         End If
 
