@@ -34,6 +34,9 @@ Friend Module Umgebung
         KzFehler = False : KzAbbruch = False : Edit_KzAend = False
         KzForm14Global = False : KzZuordFehl = False
         Pfad_PDF = "Reader"
+        ' Fresh default instances: a closed modal window is only hidden and would keep its state.
+        Global.BELVEBEX.My.MyProject.Forms.Form12 = Nothing
+        Global.BELVEBEX.My.MyProject.Forms.Form16 = Nothing
     End Sub
 
     ''' <summary>
@@ -78,11 +81,11 @@ Friend Class Dialoge
     Implements IDisposable
 
     Private WithEvents Uhr As New Timer With {.Interval = 100}
-    Private ReadOnly Antworten As New Queue(Of Action(Of Form))
-    Private ReadOnly Erwartet As New Queue(Of String)
+    Private ReadOnly Antworten As New List(Of KeyValuePair(Of String, Action(Of Form)))
     Private Seit As Date = Date.MaxValue
     Friend ReadOnly Meldungen As New List(Of String)
     Friend ReadOnly Offen As New List(Of String)
+    Private ReadOnly Fehler As New List(Of String)
 
     Friend Sub New()
         Uhr.Start()
@@ -90,42 +93,47 @@ Friend Class Dialoge
 
     ''' <summary>Queues an answer for the next modal window whose type name is Typ.</summary>
     Friend Sub Antworte(ByVal Typ As String, ByVal Aktion As Action(Of Form))
-        Erwartet.Enqueue(Typ)
-        Antworten.Enqueue(Aktion)
+        Antworten.Add(New KeyValuePair(Of String, Action(Of Form))(Typ, Aktion))
     End Sub
 
     Private Sub Uhr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Uhr.Tick
         ' The window opened last is the one that waits for an answer.
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToArray()
-            If Not f.Visible Or Not f.Modal Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
-                Meldungen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                f.DialogResult = DialogResult.OK
-                Return
-            End If
-            If Erwartet.Count > 0 AndAlso f.GetType().Name = Erwartet.Peek() Then
-                Erwartet.Dequeue()
-                Seit = Date.MaxValue
-                ' Run from the window's queue, not in the tick, so the timer keeps ticking while
-                ' the answer opens further windows.
-                Dim Aktion As Action(Of Form) = Antworten.Dequeue()
-                f.BeginInvoke(Sub() Aktion(f))
-                Return
-            End If
-            If Seit = Date.MaxValue Then Seit = Now
-            If (Now - Seit).TotalSeconds > 20 Then
-                Offen.Add(f.GetType().Name & " " & f.Text)
-                Seit = Date.MaxValue
-                f.Close()
-            End If
+        Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(w) w.Visible And w.Modal)
+        If f Is Nothing Then Return
+        If f.GetType().Name = "MessageBoxForm" Then
+            Meldungen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+            f.DialogResult = DialogResult.OK
             Return
-        Next
+        End If
+        Dim i As Integer = Antworten.FindIndex(Function(a) a.Key = f.GetType().Name)
+        If i >= 0 Then
+            Dim Aktion As Action(Of Form) = Antworten(i).Value
+            Antworten.RemoveAt(i)
+            Seit = Date.MaxValue
+            ' Run from the window's queue, not in the tick, so the timer keeps ticking while the
+            ' answer opens further windows.
+            f.BeginInvoke(Sub()
+                              Try
+                                  Aktion(f)
+                              Catch ex As Exception
+                                  Fehler.Add(ex.ToString())
+                              End Try
+                          End Sub)
+            Return
+        End If
+        If Seit = Date.MaxValue Then Seit = Now
+        If (Now - Seit).TotalSeconds > 20 Then
+            Offen.Add(f.GetType().Name & " " & f.Text)
+            Seit = Date.MaxValue
+            f.Close()
+        End If
     End Sub
 
     Friend Sub Dispose() Implements IDisposable.Dispose
         Uhr.Dispose()
+        Assert.True(Fehler.Count = 0, String.Join(vbLf, Fehler))
         Assert.Empty(Offen)
-        Assert.Empty(Erwartet)
+        Assert.Empty(Antworten.Select(Function(a) a.Key))
     End Sub
 End Class
 

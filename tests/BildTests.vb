@@ -1,0 +1,148 @@
+Imports System.Linq
+
+''' <summary>
+''' Pictures taken into the catalogue: Form10's copy, Form12's automatic and manual targets and
+''' Form11's new picture, each started from the start window as a user does.
+''' </summary>
+Public Class BildTests
+
+    Private Const Diesel As String = "Rollmaterial\BahnNormalspur1435\Lokomotiven\Diesel"
+    Private Const Elektrisch As String = "Rollmaterial\BahnNormalspur1435\Lokomotiven\Elektrisch"
+    Private Const Kirchen As String = "Immobilien\Sommer\Land\Kirchen"
+
+    Private Shared Function EEP(ByVal Ordner As String) As String
+        Return Path.Combine(Umgebung.Ordner, "EEP", Ordner)
+    End Function
+
+    <Fact>
+    Public Sub Form10_kopiert_auf_ein_vorhandenes_Bild_erst_nach_Ja_in_Form14()
+        Umgebung.Anlegen()
+        Bild("Signale\Lichtsignale", "Hp0.png", Color.Red)
+        Bild("Signale\Ampeln", "Hp0.png", Color.Blue)
+        Dim Ziel As String = Path.Combine(Katalog("Signale\Ampeln"), "Hp0.png")
+        Dim Farben As New List(Of Integer)
+        Dim Fenster As Form1 = Startfenster()
+        Fenster.TreeView1.SelectedNode = Knoten(Fenster.TreeView1.Nodes, "Signale\Lichtsignale")
+        Using d As New Dialoge
+            d.Antworte("Form10", Sub(f)
+                                     Dim Bearbeitung As Form10 = CType(f, Form10)
+                                     Dim Signale As TreeNode = Bearbeitung.TreeView1.Nodes(0)
+                                     d.Antworte("Form14", Sub(g)
+                                                              Assert.Equal("Hp0.png", CType(g, Form14).Label2.Text)
+                                                              Assert.False(CType(g, Form14).CheckBox1.Visible)
+                                                              CType(g, Form14).Button2.PerformClick()
+                                                          End Sub)
+                                     d.Antworte("Form14", Sub(g) CType(g, Form14).Button1.PerformClick())
+                                     Bearbeitung.TreeView1.SelectedNode = Signale.Nodes(0)
+                                     Bearbeitung.Button2.PerformClick()
+                                     Farben.Add(Farbe(Ziel).ToArgb())
+                                     Bearbeitung.TreeView1.SelectedNode = Signale.Nodes(1)
+                                     Bearbeitung.TreeView1.SelectedNode = Signale.Nodes(0)
+                                     Bearbeitung.Button2.PerformClick()
+                                     Farben.Add(Farbe(Ziel).ToArgb())
+                                     Bearbeitung.Button5.PerformClick()
+                                 End Sub)
+            Fenster.ListView1.Items(0).Selected = True
+        End Using
+        Assert.Equal({Color.Blue.ToArgb(), Color.Red.ToArgb()}, Farben)
+        Assert.True(File.Exists(Path.Combine(Katalog("Signale\Lichtsignale"), "Hp0.png")))
+    End Sub
+
+    <Fact>
+    Public Sub Form12_Automatik_legt_die_Bilder_nach_Kategorie_ab_und_laesst_vorhandene_aus()
+        Umgebung.Anlegen()
+        Bild(Elektrisch, "Elektrolok E 10.png", Color.Blue)
+        Dim Fenster As Form1 = Startfenster()
+        Dim Ziele As New List(Of String)
+        Using d As New Dialoge
+            d.Antworte("Form12", Sub(f)
+                                     Dim Modelle As Form12 = CType(f, Form12)
+                                     d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, EEP("Resourcen/Rollmaterial/Loks")))
+                                     d.Antworte("Form9", Sub(g)
+                                                             Dim Auswahl As Form9 = CType(g, Form9)
+                                                             Ziele.AddRange(Auswahl.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text & " " & i.Text))
+                                                             Auswahl.Button1.PerformClick()
+                                                         End Sub)
+                                     Modelle.Button3.PerformClick()
+                                     Modelle.Button7.PerformClick()
+                                     Modelle.Button1.PerformClick()
+                                     Assert.Equal("1", Modelle.Label1.Text)
+                                     Modelle.Button2.PerformClick()
+                                 End Sub)
+            Klick(Fenster.Button4)
+        End Using
+        Assert.Equal({"02 " & Diesel, "03 " & Elektrisch}, Ziele)
+        Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog(Diesel), "Diesellok V 200.png")))
+        Assert.Equal(Color.Blue.ToArgb(), Farbe(Path.Combine(Katalog(Elektrisch), "Elektrolok E 10.png")).ToArgb())
+        Assert.Empty(Directory.GetFiles(EEP("Resourcen/Rollmaterial/Loks"), "*.png"))
+    End Sub
+
+    <Fact>
+    Public Sub Form12_manuelles_Ziel_fragt_einmal_und_ersetzt_dann_fuer_alle_Bilder()
+        Umgebung.Anlegen()
+        Bild(Kirchen, "Bahnhof Nord.png", Color.Blue)
+        Bild(Kirchen, "Stellwerk Ost.png", Color.Blue)
+        Dim Fenster As Form1 = Startfenster()
+        Dim Gefragt As New List(Of String)
+        Using d As New Dialoge
+            d.Antworte("Form12", Sub(f)
+                                     Dim Modelle As Form12 = CType(f, Form12)
+                                     d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, EEP("Resourcen/Immobilien")))
+                                     d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, Katalog(Kirchen)))
+                                     d.Antworte("Form14", Sub(g)
+                                                              Dim Frage As Form14 = CType(g, Form14)
+                                                              Gefragt.Add(Path.GetFileName(Frage.Label2.Text.Replace("\", "/")))
+                                                              Frage.CheckBox1.Checked = True
+                                                              Frage.Button1.PerformClick()
+                                                          End Sub)
+                                     Modelle.RadioButton1.Checked = True
+                                     Modelle.Button3.PerformClick()
+                                     Modelle.Button4.PerformClick()
+                                     Modelle.Button1.PerformClick()
+                                     Assert.Equal("2", Modelle.Label1.Text)
+                                     Modelle.Button2.PerformClick()
+                                 End Sub)
+            Klick(Fenster.Button4)
+        End Using
+        Assert.Single(Gefragt)
+        Assert.True(KzForm14Global)
+        For Each Name As String In {"Bahnhof Nord.png", "Stellwerk Ost.png"}
+            Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog(Kirchen), Name)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Form11_Modellwahl_fuehrt_mit_dem_Modellnamen_zu_Form10_und_fuegt_unter_dem_Ini_Namen_ein()
+        Umgebung.Anlegen()
+        Dim Fenster As Form1 = Startfenster()
+        Using d As New Dialoge
+            d.Antworte("Form11", Sub(f)
+                                     Dim Auswahl As Form11 = CType(f, Form11)
+                                     d.Antworte("DialogForm", Dateiwahl(EEP("Resourcen/Immobilien/Bahnhof_Nord.3dm")))
+                                     Auswahl.Button3.PerformClick()
+                                     Assert.Equal("Bahnhof_Nord", Auswahl.Label5.Text)
+                                     Auswahl.Button1.PerformClick()
+                                     Auswahl.Button5.PerformClick()
+                                     Auswahl.Button2.PerformClick()
+                                 End Sub)
+            d.Antworte("Form10", Sub(f)
+                                     Dim Bearbeitung As Form10 = CType(f, Form10)
+                                     Assert.Equal("Bahnhof Nord", Bearbeitung.Label1.Text)
+                                     Dim Immobilien As TreeNode = Bearbeitung.TreeView1.Nodes(3)
+                                     Bearbeitung.TreeView1.SelectedNode = Immobilien.Nodes(0).Nodes(1).Nodes(0)
+                                     Bearbeitung.Button4.PerformClick()
+                                     Bearbeitung.Button5.PerformClick()
+                                 End Sub)
+            Klick(Fenster.Button3)
+        End Using
+        Assert.Equal("Bahnhof_Nord", EEP_ModellName)
+        Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog("Immobilien\Sommer\Verkehr\Bahnhofsanlagen"), "Bahnhof Nord.png")))
+    End Sub
+
+    Private Shared Function Ecke(ByVal Datei As String) As Integer
+        Using b As New Bitmap(Datei)
+            Return b.GetPixel(5, 5).ToArgb()
+        End Using
+    End Function
+
+End Class
