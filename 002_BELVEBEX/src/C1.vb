@@ -943,7 +943,7 @@ ModuGruppenRest:
                 End If
             End If
 
-            If SuchIndex <= BldTab_Ind - 2 Then
+            If SuchIndex <= BldTab_Ind - 3 Then
                 TeilString = Len(Trim(BldTab(SuchIndex + 2)))
                 If Mid(SuchName, 1, TeilString) = Trim(BldTab(SuchIndex + 2)) Then
                     Rc = True
@@ -1000,7 +1000,7 @@ ModuEinzelRest:
                 End If
             End If
 
-            If SuchIndex <= BldTab_Ind - 2 Then
+            If SuchIndex <= BldTab_Ind - 3 Then
                 If Trim(SuchName) = Trim(BldTab(SuchIndex + 2)) Then
                     Rc = True
                     Exit Do
