@@ -29,14 +29,15 @@ Friend Module Umgebung
         ' As P01 reads them from the shipped Parameter.txt.
         BildFormat = ".png" : KzAusschl1 = True : KzAusschl2 = True : KzModGrp = True
         KzSleep1 = 0 : KzSleep2 = 0 : Bildausschnitt = 0
-        ' Counters that P07 and the forms keep across calls in one process.
-        MoZu_Ind = 0 : UebSchr_Ind = 0 : ZiOrd_Ind = 0 : Bild_Ind = 0 : BildPfad = Nothing
+        ' Counters that the forms keep across calls in one process.
+        ZiOrd_Ind = 0 : Bild_Ind = 0 : BildPfad = Nothing
         KzFehler = False : KzAbbruch = False : Edit_KzAend = False
         KzForm14Global = False : KzZuordFehl = False
         Pfad_PDF = "Reader"
         ' Fresh default instances: a closed modal window is only hidden and would keep its state.
         Global.BELVEBEX.My.MyProject.Forms.Form12 = Nothing
         Global.BELVEBEX.My.MyProject.Forms.Form16 = Nothing
+        Form20.AuswZeile = 0
     End Sub
 
     ''' <summary>
@@ -45,6 +46,7 @@ Friend Module Umgebung
     ''' </summary>
     Friend Function Startfenster() As Form1
         Dim Fenster As New Form1
+        MoZu_Ind = 0 : UebSchr_Ind = 0
         Fenster.P01_StartAbschliessen()
         Dim Griffe = {Fenster.Handle, Fenster.TreeView1.Handle, Fenster.ListView1.Handle}
         Return Fenster
