@@ -52,6 +52,17 @@ Friend Module Umgebung
         Return Fenster
     End Function
 
+    ''' <summary>Opens picture Nr of a catalogue leaf in Form10 from the start window's browser.</summary>
+    Friend Sub Bearbeiten(ByVal d As Dialoge, ByVal Blatt As String, ByVal Nr As Integer, ByVal Aktion As Action(Of Form10))
+        Dim Fenster As Form1 = Startfenster()
+        Fenster.TreeView1.SelectedNode = Knoten(Fenster.TreeView1.Nodes, Blatt)
+        d.Antworte("Form10", Sub(f)
+                                 Aktion(CType(f, Form10))
+                                 CType(f, Form10).Button5.PerformClick()
+                             End Sub)
+        Fenster.ListView1.Items(Nr).Selected = True
+    End Sub
+
     Friend Function Katalog(ByVal Blatt As String) As String
         Return Path.Combine(Ordner, "Katalog", Blatt.Replace("\", "/"))
     End Function
