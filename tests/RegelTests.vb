@@ -242,6 +242,29 @@ Public Class RegelTests
     End Sub
 
     <Fact>
+    Public Sub Form1_blaettert_in_Seiten_zu_55_Bildern()
+        Umgebung.Anlegen()
+        For i As Integer = 1 To 57
+            Bild("Güter", "Bild" & i.ToString("00") & ".png", Color.Red)
+        Next
+        Dim Fenster As Form1 = Startfenster()
+        Fenster.TreeView1.SelectedNode = Knoten(Fenster.TreeView1.Nodes, "Güter")
+        Assert.Equal(55, Fenster.ListView1.Items.Count)
+        Assert.False(Fenster.Button1.Enabled)
+        Klick(Fenster.Button2)
+        Assert.Equal({"Bild56", "Bild57"}, Fenster.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.False(Fenster.Button2.Enabled)
+        Using d As New Dialoge
+            d.Antworte("Form10", Sub(f)
+                                     Assert.Equal("Bild57", CType(f, Form10).Label1.Text)
+                                     CType(f, Form10).Button5.PerformClick()
+                                 End Sub)
+            Fenster.ListView1.Items(1).Selected = True
+        End Using
+        Assert.Equal({1, 1}, {CInt(Edit_Bild), CInt(Edit_Seite)})
+    End Sub
+
+    <Fact>
     Public Sub Form20_P02_kopiert_eine_Zeile_vor_der_Zielstelle_nach_hinten()
         Umgebung.Anlegen()
         Dim Vorher As String() = ZuordnungTests.Gelesen()

@@ -74,9 +74,10 @@ Partial Class Form1
         '
         'Button1
         '
-        Me.Button1.BackColor = System.Drawing.Color.Lime
+        Me.Button1.BackColor = System.Drawing.Color.Khaki
         Me.Button1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button1.Text = "< Seite"
+        Me.Button1.Enabled = False
         Me.Button1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button1.Location = New System.Drawing.Point(324, 500)
         Me.Button1.Name = "Button1"
@@ -86,9 +87,10 @@ Partial Class Form1
         '
         'Button2
         '
-        Me.Button2.BackColor = System.Drawing.Color.Lime
+        Me.Button2.BackColor = System.Drawing.Color.Khaki
         Me.Button2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button2.Text = "Seite >"
+        Me.Button2.Enabled = False
         Me.Button2.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Button2.Location = New System.Drawing.Point(430, 500)
         Me.Button2.Name = "Button2"

@@ -7,13 +7,6 @@ Imports System.IO
 ''' starts whenever the window becomes visible; it closes at the end or when cancelled.
 ''' </summary>
 Public Class Form19
-    Friend Declare Function BitBlt Lib "gdi32" (ByVal hDescDC As IntPtr, ByVal x As Integer, _
-                                                 ByVal y As Integer, ByVal nWidth As Integer, _
-                                                 ByVal nHeight As Integer, ByVal hSrcDC As IntPtr, _
-                                                 ByVal xSrc As Integer, ByVal ySrc As Integer, _
-                                                 ByVal dwRop As Integer) As Integer
-    Friend Const SRCCOPY As Integer = &HCC0020
-
     Dim SAbbruch As Boolean = False
 
     Private Sub Form19_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
@@ -95,7 +88,7 @@ Ende:
         Dim D1 As IntPtr = BildGrü.GetHdc
         Dim D2 As IntPtr = BildMem.GetHdc
 
-        BitBlt(D2, 0, 0, Me.ClientRectangle.Width, Me.ClientRectangle.Height, D1, 0, 0, SRCCOPY)
+        Form12.BitBlt(D2, 0, 0, Me.ClientRectangle.Width, Me.ClientRectangle.Height, D1, 0, 0, Form12.SRCCOPY)
         BildGrü.ReleaseHdc(D1)
         BildMem.ReleaseHdc(D2)
         Graphics.FromImage(BildNeu).DrawImage(Buffer, 0, 0, _
