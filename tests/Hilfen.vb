@@ -34,7 +34,7 @@ Friend Module Umgebung
         KzFehler = False : KzAbbruch = False : Edit_KzAend = False
         KzForm14Global = False : KzZuordFehl = False
         Pfad_PDF = "Reader"
-        ' Fresh default instances: a closed modal window is only hidden and would keep its state.
+        ' Fresh default instances: a closed modal window is only hidden and keeps its controls' state.
         Global.BELVEBEX.My.MyProject.Forms.Form12 = Nothing
         Global.BELVEBEX.My.MyProject.Forms.Form16 = Nothing
         Form20.AuswZeile = 0
