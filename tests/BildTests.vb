@@ -73,36 +73,72 @@ Public Class BildTests
     End Sub
 
     <Fact>
-    Public Sub Form12_manuelles_Ziel_fragt_einmal_und_ersetzt_dann_fuer_alle_Bilder()
+    Public Sub Form12_Abbruch_der_Ordnerwahl_stoert_die_folgende_Uebernahme_nicht()
+        Umgebung.Anlegen()
+        Dim Fenster As Form1 = Startfenster()
+        Using d As New Dialoge
+            d.Antworte("Form12", Sub(f)
+                                     Dim Modelle As Form12 = CType(f, Form12)
+                                     d.Antworte("DialogForm", Sub(g) Knopf(g, "Cancel").PerformClick())
+                                     d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, EEP("Resourcen/Rollmaterial/Loks")))
+                                     d.Antworte("DialogForm", Sub(g) Knopf(g, "Cancel").PerformClick())
+                                     d.Antworte("Form9", Sub(g) CType(g, Form9).Button1.PerformClick())
+                                     Modelle.Button3.PerformClick()
+                                     Modelle.Button3.PerformClick()
+                                     Modelle.Button4.PerformClick()
+                                     Modelle.Button7.PerformClick()
+                                     Modelle.Button1.PerformClick()
+                                     Assert.Equal("Bilder übernommen", Modelle.Label2.Text)
+                                     Modelle.Button2.PerformClick()
+                                 End Sub)
+            Klick(Fenster.Button4)
+        End Using
+        Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog(Diesel), "Diesellok V 200.png")))
+        Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog(Elektrisch), "Elektrolok E 10.png")))
+    End Sub
+
+    <Fact>
+    Public Sub Form12_manuelles_Ziel_fragt_einmal_ersetzt_alle_Bilder_und_die_naechste_Uebernahme_fragt_wieder()
         Umgebung.Anlegen()
         Bild(Kirchen, "Bahnhof Nord.png", Color.Blue)
         Bild(Kirchen, "Stellwerk Ost.png", Color.Blue)
         Dim Fenster As Form1 = Startfenster()
         Dim Gefragt As New List(Of String)
         Using d As New Dialoge
-            d.Antworte("Form12", Sub(f)
-                                     Dim Modelle As Form12 = CType(f, Form12)
-                                     d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, EEP("Resourcen/Immobilien")))
-                                     d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, Katalog(Kirchen)))
-                                     d.Antworte("Form14", Sub(g)
-                                                              Dim Frage As Form14 = CType(g, Form14)
-                                                              Gefragt.Add(Path.GetFileName(Frage.Label2.Text.Replace("\", "/")))
-                                                              Frage.CheckBox1.Checked = True
-                                                              Frage.Button1.PerformClick()
-                                                          End Sub)
-                                     Modelle.RadioButton1.Checked = True
-                                     Modelle.Button3.PerformClick()
-                                     Modelle.Button4.PerformClick()
-                                     Modelle.Button1.PerformClick()
-                                     Assert.Equal("2", Modelle.Label1.Text)
-                                     Modelle.Button2.PerformClick()
-                                 End Sub)
-            Klick(Fenster.Button4)
+            For Each Fuer_alle As Boolean In {True, False}
+                d.Antworte("Form12", Sub(f)
+                                         Dim Modelle As Form12 = CType(f, Form12)
+                                         d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, EEP("Resourcen/Immobilien")))
+                                         d.Antworte("DialogForm", Ordnerwahl(Modelle.FolderBrowserDialog1, Katalog(Kirchen)))
+                                         ' "Ja" for all the first time; the second time each picture is asked, "Nein".
+                                         For Mal As Integer = 1 To If(Fuer_alle, 1, 2)
+                                             d.Antworte("Form14", Sub(g)
+                                                                      Dim Frage As Form14 = CType(g, Form14)
+                                                                      Gefragt.Add(Path.GetFileName(Frage.Label2.Text.Replace("\", "/")))
+                                                                      Frage.CheckBox1.Checked = Fuer_alle
+                                                                      If Fuer_alle Then Frage.Button1.PerformClick() Else Frage.Button2.PerformClick()
+                                                                  End Sub)
+                                         Next
+                                         Modelle.RadioButton1.Checked = True
+                                         Modelle.Button3.PerformClick()
+                                         Modelle.Button4.PerformClick()
+                                         Modelle.Button1.PerformClick()
+                                         Assert.Equal("2", Modelle.Label1.Text)
+                                         Modelle.Button2.PerformClick()
+                                     End Sub)
+                Klick(Fenster.Button4)
+                If Fuer_alle Then
+                    Assert.Single(Gefragt)
+                    For Each Name As String In {"Bahnhof Nord.png", "Stellwerk Ost.png"}
+                        Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog(Kirchen), Name)))
+                        Bild(Kirchen, Name, Color.Blue)
+                    Next
+                End If
+            Next
         End Using
-        Assert.Single(Gefragt)
-        Assert.True(KzForm14Global)
+        Assert.Equal(3, Gefragt.Count)
         For Each Name As String In {"Bahnhof Nord.png", "Stellwerk Ost.png"}
-            Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog(Kirchen), Name)))
+            Assert.Equal(Color.Blue.ToArgb(), Ecke(Path.Combine(Katalog(Kirchen), Name)))
         Next
     End Sub
 

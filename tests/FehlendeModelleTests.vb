@@ -14,10 +14,9 @@ Public Class FehlendeModelleTests
         Return Suche.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text & " > " & i.SubItems(5).Text).OrderBy(Function(t) t).ToArray()
     End Function
 
-    ''' <summary>A search in a fresh Form16, opened from the start window; Nach runs before it closes.</summary>
+    ''' <summary>A search in Form16, opened from the start window; Nach runs before it closes.</summary>
     Private Shared Function Suchen(ByVal Fenster As Form1, ByVal d As Dialoge, ByVal Nach As Action(Of Form16)) As String()
         Dim Gefunden As String() = Nothing
-        Global.BELVEBEX.My.MyProject.Forms.Form16 = Nothing
         d.Antworte("Form16", Sub(f)
                                  Dim Suche As Form16 = CType(f, Form16)
                                  Suche.Button1.PerformClick()
@@ -42,9 +41,20 @@ Public Class FehlendeModelleTests
                                                                                        Wahl.ListBox1.SelectedItem = "Signale\Formsignale"
                                                                                        Wahl.Button1.PerformClick()
                                                                                    End Sub)
-                                                              Zeile(Suche, "Ls_Hp01").Focused = True
-                                                              Zeile(Suche, "Ls_Hp01").Selected = True
+                                                              ' A row without a folder: nothing is selected, so "Übernehmen" asks for one.
+                                                              d.Antworte("Form18", Sub(g)
+                                                                                       Dim Wahl As Form18 = CType(g, Form18)
+                                                                                       Assert.Null(Wahl.ListBox1.SelectedItem)
+                                                                                       Wahl.Button1.PerformClick()
+                                                                                       Wahl.Button2.PerformClick()
+                                                                                   End Sub)
+                                                              For Each Modell As String In {"Ls_Hp01", "UNSICHTBAR"}
+                                                                  Zeile(Suche, Modell).Focused = True
+                                                                  Zeile(Suche, Modell).Selected = True
+                                                              Next
+                                                              Assert.Contains("Bitte wählen Sie einen Katalog-Ordner aus!", d.Meldungen.Single())
                                                               Assert.Equal("Signale\Formsignale", Zeile(Suche, "Ls_Hp01").SubItems(5).Text)
+                                                              Assert.Equal("???", Zeile(Suche, "UNSICHTBAR").SubItems(5).Text)
                                                               Suche.Button4.PerformClick()
                                                           End Sub)
             Assert.Equal({"E10 > Rollmaterial\BahnNormalspur1435\Lokomotiven\Elektrisch",

@@ -32,12 +32,10 @@ Friend Module Umgebung
         ' Counters that the forms keep across calls in one process.
         ZiOrd_Ind = 0 : Bild_Ind = 0 : BildPfad = Nothing
         KzFehler = False : KzAbbruch = False : Edit_KzAend = False
-        KzForm14Global = False : KzZuordFehl = False
         Pfad_PDF = "Reader"
-        ' Fresh default instances: a closed modal window is only hidden and keeps its controls' state.
+        ' A fresh default instance, as a new process has: a closed modal window is only hidden and
+        ' keeps its controls' state.
         Global.BELVEBEX.My.MyProject.Forms.Form12 = Nothing
-        Global.BELVEBEX.My.MyProject.Forms.Form16 = Nothing
-        Form20.AuswZeile = 0
     End Sub
 
     ''' <summary>

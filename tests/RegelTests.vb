@@ -97,9 +97,11 @@ Public Class RegelTests
         Umgebung.Anlegen()
         Startfenster()
         Bild("Rollmaterial\BahnNormalspur1435\Lokomotiven\Elektrisch", "Elektrolok E 10.png", Color.Blue)
+        Bild("Rollmaterial\Sonstige", "Kran.png", Color.Blue)
         P10_BildIndexTabelleAufbauen("X"c)
-        Assert.Equal({"ELEKTROLOKE10"}, BldTab)
+        Assert.Equal({"ELEKTROLOKE10", "KRAN"}, BldTab)
         Assert.True(Gefunden("Elektrolok E 10"))
+        Assert.True(Gefunden("Kran"))
     End Sub
 
     <Fact>
@@ -142,6 +144,8 @@ Public Class RegelTests
                                                 End Function
         Assert.Equal("Immobilien\Sommer\Verkehr\StreckenAusstattung", Ordner("Stellwerk Ost"))
         Assert.Equal("Immobilien\Sommer\Verkehr\Bahnhofsanlagen", Ordner("Bahnhof_Nord"))
+        ' As a take-over run of Form12 starts.
+        KzZuordFehl = False
         Using d As New Dialoge
             Assert.Equal("Immobilien\Sommer\Verkehr\StreckenAusstattung", Ordner("Kiosk"))
             Assert.Equal("Immobilien\Sommer\Verkehr\StreckenAusstattung", Ordner("Kiosk"))

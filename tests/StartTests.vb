@@ -17,7 +17,8 @@ Public Class StartTests
         Assert.Equal("Signale\Ampeln", Pfad_Katalog(0))
         Assert.Equal("Oberflächen\Feld- und Gehwege", Pfad_Katalog(17))
         Assert.Equal("Rollmaterial\Schifffahrt\Sonstige", Pfad_Katalog(161))
-        Assert.Equal(162, Pfad_Katalog.Length)
+        Assert.Equal("Rollmaterial\Sonstige", Pfad_Katalog(164))
+        Assert.Equal(165, Pfad_Katalog.Length)
         Assert.Empty(Directory.GetFiles(Path.Combine(Ordner, "Temp")))
     End Sub
 
@@ -72,6 +73,17 @@ Public Class StartTests
         Assert.Equal("Lichtsignale", Form1.KatGr2)
         Assert.Same(Knoten(Fenster.TreeView1.Nodes, "Signale\Lichtsignale"), Fenster.TreeView1.SelectedNode)
         Assert.Equal({"Standard"}, Fenster.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        ' A reset that is cancelled leaves the browser where it is.
+        Fenster.TreeView1.SelectedNode = Knoten(Fenster.TreeView1.Nodes, "Signale\Ampeln")
+        Using d As New Dialoge
+            d.Antworte("Form13", Sub(f)
+                                     d.Antworte("DialogForm", Sub(g) Knopf(g, "Cancel").PerformClick())
+                                     CType(f, Form13).Button1.PerformClick()
+                                     CType(f, Form13).Button3.PerformClick()
+                                 End Sub)
+            Klick(Fenster.Button5)
+        End Using
+        Assert.Same(Knoten(Fenster.TreeView1.Nodes, "Signale\Ampeln"), Fenster.TreeView1.SelectedNode)
     End Sub
 
 End Class

@@ -72,6 +72,22 @@ Public Class ZuordnungTests
     End Sub
 
     <Fact>
+    Public Sub Zeile_001_oeffnet_als_erste_Form21_auch_beim_naechsten_Oeffnen_von_Form20()
+        Umgebung.Anlegen()
+        Using d As New Dialoge
+            For Mal As Integer = 1 To 2
+                Bearbeiten(d, Sub(Zuordnung)
+                                  d.Antworte("Form21", Sub(f)
+                                                           Assert.StartsWith("Zeile 001:", CType(f, Form21).Label1.Text)
+                                                           CType(f, Form21).Button2.PerformClick()
+                                                       End Sub)
+                                  Waehlen(Zuordnung, 0)
+                              End Sub)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Kopierte_Zeile_steht_hinter_der_angegebenen_Zeile()
         Umgebung.Anlegen()
         Dim Vorher As String() = Gelesen()

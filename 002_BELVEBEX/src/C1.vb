@@ -165,7 +165,7 @@ Public Class C1
     Public Shared Fehl_RetOpt2 As Boolean              '   Antwort-Kennzeichen Option2
     Public Shared Fehl_RetOpt3 As Boolean              '   Antwort-Kennzeichen Option3
     '
-    Public Shared Pfad_Katalog(161) As String          '   Tabelle Katalog-Struktur-Namen (Indexfeld 0-161)
+    Public Shared Pfad_Katalog(164) As String          '   Tabelle Katalog-Struktur-Namen (Indexfeld 0-164)
     Public Shared Pfad_ResuEx As String                '   z.B. "C:\ResuEx\"
     Public Shared Pfad_EEP As String                   '   z.B. "C:\Program Files\Trend\EEP7\Resourcen"
     Public Shared Pfad_EEP_Unp As String               '   z.B. "C:\Program Files\Trend\EEP7\Resourcen.Unp"
@@ -720,7 +720,7 @@ Public Class C1
         'Verwendung ................................................................................
         Dim Tmp0 As String : Dim Tmp1 As String : Dim Dirname As String
         ' Rebuilds BldTab from the picture files in the catalogue folders Pfad_Katalog(0) to
-        ' (161). Each name is cut at its picture extension and upper-cased. Then "-", "_" and
+        ' (164). Each name is cut at its picture extension and upper-cased. Then "-", "_" and
         ' "!" become blanks and Ä, Ö, Ü become A, O, U, and P96 removes the blanks and turns ß
         ' into SS. Example: "Lok_BR-01.jpg" becomes "LOKBR01". P11 normalises the search name
         ' the same way, so both must change together. FU "G" drives the progress bar on
@@ -741,9 +741,9 @@ Public Class C1
         BldTab_Dim = 4000
         '
         If FU = "G" Then
-            Form16.ProgressBar1.Maximum = 161
+            Form16.ProgressBar1.Maximum = 164
         End If
-        For x = 0 To 161
+        For x = 0 To 164
             If FU = "G" Then
                 Form16.ProgressBar1.Value = x
                 Form16.GroupBox1.BringToFront()         ' visible is not enough

@@ -202,6 +202,12 @@ Public Class Form12 ' UserModelle
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                                                    Handles Button1.Click
 
+        ' A take-over run starts afresh: a cancelled or wrong choice before it, Form14's answer
+        ' "für alle" and P17's notice of an earlier run no longer count.
+        KzFehler = False
+        C1.KzForm14Global = False
+        C1.KzZuordFehl = False
+
         P01_ModellTabelleAnlegen()
 
         ' The settings are locked only after P01, because P01 reads KzDublette.
@@ -1018,9 +1024,9 @@ Fehler: BildBetr = "Dieses Verzeichnis ist nicht vorhanden, leer, oder es befind
 
         Next
 
-        ' Only an exact match, after trimming and case-sensitive, with one of the 162 catalogue
+        ' Only an exact match, after trimming and case-sensitive, with one of the 165 catalogue
         ' leaf paths clears KzFehler.
-        For Zaehler1 = 0 To 161
+        For Zaehler1 = 0 To 164
 
             If Strings.Trim(KatVergl) = Strings.Trim(C1.Pfad_Katalog(Zaehler1)) Then
                 KzFehler = False

@@ -14,7 +14,8 @@ Public Class Form18
                 If Pfad <> Nothing Then ListBox1.Items.Add(Pfad)
             Next
         End If
-        ListBox1.SelectedItem = Form16.EEPResuOrd(Form16.AuswZeile)
+        ' A folder that is not in the list ("???") leaves nothing selected.
+        ListBox1.SelectedIndex = ListBox1.Items.IndexOf(Form16.EEPResuOrd(Form16.AuswZeile))
     End Sub
 
     ' Übernehmen

@@ -33,6 +33,8 @@ Public Class Form19
         Dim Pfad As String
 
         Edit_KzAend = False
+        ' Form14's "für alle" holds for this run only.
+        KzForm14Global = False
         ProgressBar1.Maximum = Math.Max(0, Form16.EEPModNeu_Ind - 1)
         For n = 0 To Form16.EEPModNeu_Ind - 1
             ProgressBar1.Value = n

@@ -23,6 +23,8 @@ Public Class Form20
     Private Sub Form20_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         KzEnde = False
         KzKlick = True
+        ' No row is chosen yet, so the first click on any row opens Form21.
+        AuswZeile = -1
 
         Button1.Enabled = True
         Button1.BackColor = Color.Lime
