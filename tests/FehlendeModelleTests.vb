@@ -72,6 +72,7 @@ Public Class FehlendeModelleTests
                 End Using
             Next
             Assert.Equal({"UNSICHTBAR"}, File.ReadAllLines(Path.Combine(Ordner, "AusschlModelle.txt")))
+            ' Opened a second time in this process: no Form18 opens by itself, which Dialoge would report.
             Assert.Empty(Suchen(Fenster, d, Sub(Suche) Return))
             Assert.Contains("bereits im ResuEx-Katalog enthalten", d.Meldungen.Last())
         End Using
