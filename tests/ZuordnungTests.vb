@@ -88,22 +88,31 @@ Public Class ZuordnungTests
     End Sub
 
     <Fact>
-    Public Sub Kopierte_Zeile_steht_hinter_der_angegebenen_Zeile()
+    Public Sub Kopierte_Zeile_steht_hinter_der_angegebenen_Zeile_Aenderungen_gehen_an_die_gewaehlte_Zeile()
         Umgebung.Anlegen()
         Dim Vorher As String() = Gelesen()
         Using d As New Dialoge
             Bearbeiten(d, Sub(Zuordnung)
+                              ' Row 005 copied behind row 1 with a new filter: the copy lands above it.
                               d.Antworte("Form21", Sub(f)
                                                        Dim Aendern As Form21 = CType(f, Form21)
                                                        Aendern.CheckBox1.Checked = True : Aendern.TextBox1.Text = "1"
+                                                       Aendern.CheckBox2.Checked = True : Aendern.TextBox2.Text = "Halle"
                                                        Aendern.Button1.PerformClick()
                                                    End Sub)
-                              Waehlen(Zuordnung, 3)
-                              Assert.Equal(6, Zuordnung.ListView1.Items.Count)
+                              Waehlen(Zuordnung, 4)
+                              ' Row 003 copied behind the second-to-last row.
+                              d.Antworte("Form21", Sub(f)
+                                                       Dim Aendern As Form21 = CType(f, Form21)
+                                                       Aendern.CheckBox1.Checked = True : Aendern.TextBox1.Text = "5"
+                                                       Aendern.Button1.PerformClick()
+                                                   End Sub)
+                              Waehlen(Zuordnung, 2)
+                              Assert.Equal(7, Zuordnung.ListView1.Items.Count)
                               Zuordnung.Button3.PerformClick()
                           End Sub)
         End Using
-        Assert.Equal({Vorher(0), Vorher(3), Vorher(1), Vorher(2), Vorher(3), Vorher(4)}, Gelesen())
+        Assert.Equal({Vorher(0), Vorher(4), Vorher(1), Vorher(2), Vorher(3), Vorher(1), "Signale|Halle|04|Lichtsignale|Signale\Lichtsignale"}, Gelesen())
     End Sub
 
 End Class

@@ -169,9 +169,9 @@ Public Class Form20
     Private Sub P02_ZeileKopierenHinter()
         Dim n As Short
 
-        ' Zeile is the last used row, so the copy is appended in the spare slot at MoZu_Ind and no
-        ' shift is needed.
-        If Zeile + 1 = C1.MoZu_Ind Then     '          'Derzeit vorletzte, neue letzte
+        ' Zeile is the row number from Form21 (1 to MoZu_Ind), so the copy goes to index Zeile.
+        ' Behind the last row it is appended in the spare slot at MoZu_Ind and no shift is needed.
+        If Zeile = C1.MoZu_Ind Then         '          'Derzeit letzte, neue letzte
             C1.MoZuEEP(C1.MoZu_Ind) = C1.MoZuEEP(AuswZeile)
             C1.MoZuKat(C1.MoZu_Ind) = C1.MoZuKat(AuswZeile)
             C1.MoZuTxt(C1.MoZu_Ind) = C1.MoZuTxt(AuswZeile)
@@ -188,13 +188,15 @@ Public Class Form20
             Next
 
             ' The shift has moved the selected row to AuswZeile + 1, so it must be read from
-            ' there. In case B the selected row lies at or before Zeile and has not moved.
+            ' there, and AuswZeile follows it, so P03 to P06 change the selected row. In case B the
+            ' selected row's values still stand at AuswZeile.
             If AuswZeile > Zeile Then                                   '  A)
                 C1.MoZuEEP(Zeile) = C1.MoZuEEP(AuswZeile + 1)
                 C1.MoZuKat(Zeile) = C1.MoZuKat(AuswZeile + 1)
                 C1.MoZuTxt(Zeile) = C1.MoZuTxt(AuswZeile + 1)
                 C1.MoZuFil(Zeile) = C1.MoZuFil(AuswZeile + 1)
                 C1.MoZuRes(Zeile) = C1.MoZuRes(AuswZeile + 1)
+                AuswZeile = AuswZeile + 1
             Else                                '                               'B)
                 C1.MoZuEEP(Zeile) = C1.MoZuEEP(AuswZeile)
                 C1.MoZuKat(Zeile) = C1.MoZuKat(AuswZeile)
@@ -217,6 +219,9 @@ Public Class Form20
             ReDim Preserve C1.MoZuFil(C1.MoZu_Dim)
             ReDim Preserve C1.MoZuRes(C1.MoZu_Dim)
         End If
+
+        ' P03 to P06 write the list's row AuswZeile too, so the list must show the rows after the copy.
+        P11_DetailsAnzeigen()
 
     End Sub
 
