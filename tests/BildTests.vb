@@ -153,6 +153,12 @@ Public Class BildTests
                                      Auswahl.Button3.PerformClick()
                                      Assert.Equal("Bahnhof_Nord", Auswahl.Label5.Text)
                                      Auswahl.Button1.PerformClick()
+                                     ' The time before a user's click: Form11 repaints where the file dialog stood.
+                                     Dim Bis As Date = Now.AddMilliseconds(500)
+                                     Do While Now < Bis
+                                         Application.DoEvents()
+                                         Threading.Thread.Sleep(10)
+                                     Loop
                                      Auswahl.Button5.PerformClick()
                                      Auswahl.Button2.PerformClick()
                                  End Sub)
@@ -167,12 +173,15 @@ Public Class BildTests
             Klick(Fenster.Button3)
         End Using
         Assert.Equal("Bahnhof_Nord", EEP_ModellName)
-        Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog("Immobilien\Sommer\Verkehr\Bahnhofsanlagen"), "Bahnhof Nord.png")))
+        ' A second point inside the preview, so that another window's pixels in the capture fail.
+        For Each Abstand As Integer In {5, 90}
+            Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog("Immobilien\Sommer\Verkehr\Bahnhofsanlagen"), "Bahnhof Nord.png"), Abstand))
+        Next
     End Sub
 
-    Private Shared Function Ecke(ByVal Datei As String) As Integer
+    Private Shared Function Ecke(ByVal Datei As String, Optional ByVal Abstand As Integer = 5) As Integer
         Using b As New Bitmap(Datei)
-            Return b.GetPixel(5, 5).ToArgb()
+            Return b.GetPixel(Abstand, Abstand).ToArgb()
         End Using
     End Function
 
