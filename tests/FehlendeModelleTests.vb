@@ -75,6 +75,10 @@ Public Class FehlendeModelleTests
             ' Opened a second time in this process: no Form18 opens by itself, which Dialoge would report.
             Assert.Empty(Suchen(Fenster, d, Sub(Suche) Return))
             Assert.Contains("bereits im ResuEx-Katalog enthalten", d.Meldungen.Last())
+            ' No EEP folders that can be read, so no model at all: the same notice, and no list.
+            Directory.Delete(Path.Combine(Ordner, "EEP"), True)
+            Assert.Empty(Suchen(Fenster, d, Sub(Suche) Return))
+            Assert.Contains("bereits im ResuEx-Katalog enthalten", d.Meldungen.Last())
         End Using
     End Sub
 
@@ -91,7 +95,11 @@ Public Class FehlendeModelleTests
                                                             Optionen.CheckBox2.Checked = False
                                                             Optionen.Button1.PerformClick()
                                                         End Sub)
+                                   Dim Vorher As String() = Modelle(Suche)
                                    Suche.Button3.PerformClick()
+                                   ' A new search after the options lists each model once.
+                                   Suche.Button1.PerformClick()
+                                   Assert.Equal(Vorher, Modelle(Suche))
                                    Zeile(Suche, "V200").Checked = True
                                    Suche.Button4.PerformClick()
                                End Sub)

@@ -72,6 +72,10 @@ Public Class RegelTests
         KzModGrp = False
         Assert.False(Gefunden("Lok BR 01"))
         Assert.True(Gefunden("Lok BR"))
+        ' Tables of up to four entries are compared directly, and in group mode as prefixes too.
+        Tabelle("LOKBR", "ZAUN")
+        KzModGrp = True
+        Assert.True(Gefunden("Lok BR 01"))
     End Sub
 
     <Fact>
@@ -87,6 +91,14 @@ Public Class RegelTests
                 Next
                 Assert.False(Gefunden("AAA"), Anzahl & " AAA")
                 Assert.False(Gefunden("CHI"), Anzahl & " CHI")
+                Assert.False(Gefunden("ZZZ"), Anzahl & " ZZZ")
+            Next
+            ' Sizes where the halving of the step fell short of the first or last entry, or went
+            ' past the table's end behind its last entry.
+            For Each Anzahl As Integer In {22, 43, 172}
+                For Each Name As String In Tabelle(Enumerable.Range(1, Anzahl).Select(Function(i) "M" & i.ToString("000")).ToArray())
+                    Assert.True(Gefunden(Name), Anzahl & " " & Name)
+                Next
                 Assert.False(Gefunden("ZZZ"), Anzahl & " ZZZ")
             Next
         Next

@@ -37,6 +37,8 @@ Public Class StartTests
                                      Assert.Equal("Hp1", Bearbeitung.Label1.Text)
                                      Bearbeitung.Button3.PerformClick()
                                      Schieben(Bearbeitung.TrackBar1, 6)
+                                     ' Contrast raised from 5 to 6 moves 110 away from 128.
+                                     Schieben(Bearbeitung.TrackBar2, 6)
                                      Bearbeitung.Button10.PerformClick()
                                      Bearbeitung.Button4.PerformClick()
                                      Bearbeitung.Button5.PerformClick()
@@ -44,9 +46,47 @@ Public Class StartTests
             Fenster.ListView1.Items(1).Selected = True
         End Using
         Assert.Equal(1, Edit_Bild + Edit_Seite * 55)
-        Assert.Equal(Color.FromArgb(110, 110, 110).ToArgb(), Farbe(Path.Combine(Katalog("Signale\Lichtsignale"), "Hp1.png")).ToArgb())
+        Assert.Equal(Color.FromArgb(108, 108, 108).ToArgb(), Farbe(Path.Combine(Katalog("Signale\Lichtsignale"), "Hp1.png")).ToArgb())
         Assert.Equal(Color.FromArgb(100, 100, 100).ToArgb(), Farbe(Path.Combine(Katalog("Signale\Lichtsignale"), "Hp0.png")).ToArgb())
         Assert.Equal(2, Fenster.ListView1.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Form10_schneidet_den_markierten_Ausschnitt_in_jeder_Zugrichtung_aus()
+        Umgebung.Anlegen()
+        ' Press and release points in the 200 x 200 picture box; the top-left quarter is red.
+        Dim Zuege As New Dictionary(Of String, Point()) From {
+            {"Signale\Ampeln", {New Point(100, 100), New Point(0, 0)}},
+            {"Signale\Formsignale", {New Point(0, 100), New Point(100, 0)}},
+            {"Signale\Lichtsignale", {New Point(50, 50), New Point(50, 50)}}}
+        For Each Zug In Zuege
+            Bild(Zug.Key, "Signal.png", Color.Blue)
+            Using b As New Bitmap(Path.Combine(Katalog(Zug.Key), "Signal.png"))
+                Using g As Graphics = Graphics.FromImage(b)
+                    g.FillRectangle(Brushes.Red, 0, 0, 50, 50)
+                End Using
+                b.Save(Path.Combine(Katalog(Zug.Key), "Rot.png"), Imaging.ImageFormat.Png)
+            End Using
+            File.Delete(Path.Combine(Katalog(Zug.Key), "Signal.png"))
+            Using d As New Dialoge
+                Bearbeiten(d, Zug.Key, 0, Sub(Bearbeitung)
+                                             Dim Maus = Sub(Art As String, p As Point) GetType(Control).GetMethod(Art, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bearbeitung.PictureBox1, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+                                             Bearbeitung.Button3.PerformClick()
+                                             Bearbeitung.Button9.PerformClick()
+                                             Maus("OnMouseDown", Zug.Value(0))
+                                             If Zug.Value(1) <> Zug.Value(0) Then Maus("OnMouseMove", Zug.Value(1))
+                                             Maus("OnMouseUp", Zug.Value(1))
+                                             Bearbeitung.Button10.PerformClick()
+                                             Bearbeitung.Button4.PerformClick()
+                                         End Sub)
+            End Using
+        Next
+        Assert.Equal(Color.Red.ToArgb(), Farbe(Path.Combine(Katalog("Signale\Ampeln"), "Rot.png")).ToArgb())
+        Assert.Equal(Color.Red.ToArgb(), Farbe(Path.Combine(Katalog("Signale\Formsignale"), "Rot.png")).ToArgb())
+        ' A click without a drag marks nothing, so the picture stays as it was.
+        Using b As New Bitmap(Path.Combine(Katalog("Signale\Lichtsignale"), "Rot.png"))
+            Assert.Equal(Color.Blue.ToArgb(), b.GetPixel(75, 75).ToArgb())
+        End Using
     End Sub
 
     <Fact>
@@ -55,6 +95,7 @@ Public Class StartTests
         Bild("Signale\Lichtsignale", "Eigenes.png", Color.Red)
         Bild("Signale\Lichtsignale", "Standard.png", Color.Blue)
         File.Move(Path.Combine(Katalog("Signale\Lichtsignale"), "Standard.png"), Path.Combine(Katalog("Signale\Lichtsignale"), "Standard.Rsx"))
+        Bild("Signale\Lichtsignale", "Alt.rsx", Color.Blue)
         Dim Fenster As Form1 = Startfenster()
         Fenster.TreeView1.SelectedNode = Knoten(Fenster.TreeView1.Nodes, "Signale\Ampeln")
         Using d As New Dialoge
@@ -68,7 +109,7 @@ Public Class StartTests
                                  End Sub)
             Klick(Fenster.Button5)
         End Using
-        Assert.Equal({"Standard.Rsx"}, Directory.GetFiles(Katalog("Signale\Lichtsignale")).Select(Function(p) Path.GetFileName(p)))
+        Assert.Equal({"Alt.rsx", "Standard.Rsx"}, Directory.GetFiles(Katalog("Signale\Lichtsignale")).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal))
         Assert.Equal("Signale", Form1.KatGr1)
         Assert.Equal("Lichtsignale", Form1.KatGr2)
         Assert.Same(Knoten(Fenster.TreeView1.Nodes, "Signale\Lichtsignale"), Fenster.TreeView1.SelectedNode)

@@ -878,17 +878,26 @@ REDU1:
         Call P96_BlanksEntfernen(SuchName, Tmp0)
         SuchName = Tmp0
         ' Tables with ObGrenze 0 to 3 are settled by direct comparison with entries 0 to
-        ' ObGrenze instead of bisection.
+        ' ObGrenze instead of bisection, in group mode as prefixes.
         ObGrenze = BldTab_Ind - 1
 
         ' Bisection starts in the middle, with the step equal to that index, and halves the
-        ' step each round. CInt rounds halves to even, so 1 / 2 gives 0 and ends the halving.
+        ' step each round, rounding up, so the steps still reach both ends of the table; a step
+        ' of 1 halves to 0 and ends the halving. The index stays inside 0 to ObGrenze.
         ' Example: BldTab_Ind = 9 starts at 4 with step 4, then moves by 2 and 1, and stops at
         ' step 0.
         SuchIndex = CInt(((BldTab_Ind - 1) / 2))
         Schritt = SuchIndex
         Do
-            If ObGrenze = 0 Then
+            If ObGrenze <= 3 And KzModGrp = True Then
+                Rc = False
+                For i = 0 To ObGrenze
+                    TeilString = Len(Trim(BldTab(i)))
+                    If Mid(SuchName, 1, TeilString) = Trim(BldTab(i)) Then Rc = True
+                Next
+                Exit Do
+
+            ElseIf ObGrenze = 0 Then
                 Rc = (SuchName = BldTab(0))
                 Exit Do
 
@@ -920,9 +929,8 @@ REDU1:
                 End If
 
             ElseIf Schritt <= 0 Or SuchIndex > ObGrenze Then
-                ' Once the step reaches 0 or the index passes the top, the halving may have
-                ' stopped next to the target. The rest therefore checks SuchIndex+1, +2, -1
-                ' and -2 as a final sweep.
+                ' Once the step reaches 0, the halving may have stopped next to the target. The
+                ' rest therefore checks SuchIndex+1, +2, -1 and -2 as a final sweep.
                 If KzModGrp = True Then
                     GoTo ModuGruppenRest
                 Else
@@ -978,17 +986,17 @@ ModuGruppenSuche:
                 Exit Do
             End If
 
-            Schritt = CInt((Schritt / 2))
+            If Schritt > 1 Then Schritt = CInt(Math.Ceiling(Schritt / 2)) Else Schritt = 0
             If Mid(SuchName, 1, TeilString) < Trim(BldTab(SuchIndex)) Then
                 SuchIndex = SuchIndex - Schritt
-                ' The index is clamped at 0; moving up is limited only by the ObGrenze test at
-                ' the top of the loop.
+                ' The index is clamped at 0 and at ObGrenze.
                 If SuchIndex < 0 Then
                     SuchIndex = 0
                 End If
                 Continue Do
             ElseIf Mid(SuchName, 1, TeilString) > Trim(BldTab(SuchIndex)) Then
                 SuchIndex = SuchIndex + Schritt
+                If SuchIndex > ObGrenze Then SuchIndex = ObGrenze
                 Continue Do
             End If
 
@@ -1026,7 +1034,7 @@ ModuEinzelSuche:
                 Rc = True
                 Exit Do
             End If
-            Schritt = CInt((Schritt / 2))
+            If Schritt > 1 Then Schritt = CInt(Math.Ceiling(Schritt / 2)) Else Schritt = 0
             If Trim(SuchName) < Trim(BldTab(SuchIndex)) Then
                 SuchIndex = SuchIndex - Schritt
                 If SuchIndex < 0 Then
@@ -1034,6 +1042,7 @@ ModuEinzelSuche:
                 End If
             ElseIf Trim(SuchName) > Trim(BldTab(SuchIndex)) Then
                 SuchIndex = SuchIndex + Schritt
+                If SuchIndex > ObGrenze Then SuchIndex = ObGrenze
             Else
                 Exit Do
             End If
@@ -1892,7 +1901,7 @@ closlp:
         End If
         ' Blanks entfernen durch Kopie in neues Array
         Try            ' nachträglich Try eingesetzt, um Umlaute zu erwischen.
-            For p1 = 1 To Len(Trim(q))
+            For p1 = 1 To Len(q)
                 If Mid(q, p1, 1) <> " " Then
                     Mid(y, q1, 1) = Mid(q, p1, 1)
                     q1 = q1 + 1

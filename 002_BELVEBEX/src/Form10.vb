@@ -13,6 +13,7 @@ Public Class Form10
     Private KzLasso As Boolean = False    '   Kennzeichen: für Bild ist eine Lasso-Markierung gesetzt
     Private KzSkal As Boolean             '   Kennzeichen: Bild ist für Helligk./Kontrastveränderung markiert
     Private HWertAlt As Byte = 5          '   Kopie-Feld für Trackbar-Werte
+    Private KWertAlt As Byte = 5          '   Kopie-Feld für Trackbar2 (Kontrast)
     Private StartPosX, StartPosY As Short '   Startposition der Lasso-Markierung
     Private AktX, AktY As Short           '   akt. Position der Lasso-Markierung
     Private EndX, EndY As Short           '   Endposition der Lasso-Markierung
@@ -42,32 +43,35 @@ Public Class Form10
             DSName = Pfad_ResuEx & "Einstellungen\Parameter.txt"
         End If
         Dim SRParm As IO.StreamReader = IO.File.OpenText(DSName)
-        While SRParm.Peek > (-1)
-            '   dann den Satz in Einzelparameter aufspalten
-            Parmsatz = SRParm.ReadLine
-            P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
-            Select Case Parameter
-                Case "Bildformat"
-                    BildFormat = "." & ParmInhalt
-                Case "StandardLW"
-                    Standard_LW = ParmInhalt
-                Case "KzAusschl1"
-                    KzAusschl1 = ParmInhalt
-                Case "KzAusschl2"
-                    KzAusschl2 = ParmInhalt
-                Case "KzSleep1"
-                    KzSleep1 = ParmInhalt
-                Case "KzSleep2"
-                    KzSleep2 = ParmInhalt
-                Case "Bildausschnitt"
-                    Bildausschnitt = ParmInhalt
-                Case "HiGruFarbe"
-                    HiGruFarbe = ParmInhalt
-                Case "Directory"
-                    EEP_Directory = ParmInhalt
-            End Select
-        End While
-        SRParm.Close()
+        Try
+            While SRParm.Peek > (-1)
+                '   dann den Satz in Einzelparameter aufspalten
+                Parmsatz = SRParm.ReadLine
+                P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
+                Select Case Parameter
+                    Case "Bildformat"
+                        BildFormat = "." & ParmInhalt
+                    Case "StandardLW"
+                        Standard_LW = ParmInhalt
+                    Case "KzAusschl1"
+                        KzAusschl1 = ParmInhalt
+                    Case "KzAusschl2"
+                        KzAusschl2 = ParmInhalt
+                    Case "KzSleep1"
+                        KzSleep1 = ParmInhalt
+                    Case "KzSleep2"
+                        KzSleep2 = ParmInhalt
+                    Case "Bildausschnitt"
+                        Bildausschnitt = ParmInhalt
+                    Case "HiGruFarbe"
+                        HiGruFarbe = ParmInhalt
+                    Case "Directory"
+                        EEP_Directory = ParmInhalt
+                End Select
+            End While
+        Finally
+            SRParm.Close()
+        End Try
         Select Case Edit_Funkt
             Case 1
                 '   Bild einzeln bearbeiten
@@ -153,6 +157,7 @@ Public Class Form10
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If ZielPfad = Nothing Then Exit Sub
         Dim RC As Byte
+        Dim Uebertragen As Boolean
         Dim ExtVorhanden As String = Nothing
         Dim DSNameQ, DSNameZ As String
         DSNameQ = Nothing
@@ -191,7 +196,8 @@ Public Class Form10
 Datenübertragung:
         ' Set just before P07, which opens Form14 when the target file exists.
         KzForm14Bi = BiNa & BiEx
-        Call P07_BildVerschiebenOderKopieren(DSNameQ, DSNameZ, "C"c)
+        Call P07_BildVerschiebenOderKopieren(DSNameQ, DSNameZ, "C"c, Uebertragen)
+        If Not Uebertragen Then GoTo Datenübertragung_abgeschlossen
         Label2.Text = "... ist kopiert"
 ' Both buttons are disabled on every exit, so another copy or move needs a new tree selection.
 Datenübertragung_abgeschlossen:
@@ -233,13 +239,14 @@ Datenübertragung_abgeschlossen:
         '   Trackbar-Verarbeitung einschalten
         TrackBar1.Enabled = True
         TrackBar2.Enabled = True
-        ' Sliders and HWertAlt restart at 5, the middle of the default 0..10 range the Scroll
-        ' handlers compare against.
+        ' Sliders, HWertAlt and KWertAlt restart at 5, the middle of the default 0..10 range the
+        ' Scroll handlers compare against.
         TrackBar1.Value = 5
         TrackBar2.Value = 5
         TreeView1.Enabled = False
         TreeView1.BackColor = Color.LightGray
         HWertAlt = 5
+        KWertAlt = 5
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim DSNameQ, DSPfadZ As String '   Quell- und Zielordner
@@ -282,6 +289,7 @@ Datenübertragung_abgeschlossen:
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If ZielPfad = Nothing Then Exit Sub
         Dim RC As Byte
+        Dim Uebertragen As Boolean
         Dim ExtVorhanden As String = Nothing
         Dim DSNameQ, DSNameZ As String
         DSNameQ = Nothing
@@ -317,7 +325,8 @@ Datenübertragung_abgeschlossen:
         GoTo Datenübertragung_abgeschlossen
 Datenübertragung:
         KzForm14Bi = BiNa & BiEx
-        Call P07_BildVerschiebenOderKopieren(DSNameQ, DSNameZ, "V"c)
+        Call P07_BildVerschiebenOderKopieren(DSNameQ, DSNameZ, "V"c, Uebertragen)
+        If Not Uebertragen Then GoTo Datenübertragung_abgeschlossen
         Label2.Text = "... ist verschoben"
         ' Unlike copying, moving marks the catalogue as changed.
         Edit_KzAend = True
@@ -472,6 +481,7 @@ Datenübertragung_abgeschlossen:
         BildAlt = New Bitmap(InputFile)
         InputFile.Close()
         BildNeu = BildAlt
+        SaveBild.Dispose()
         SaveBild = BildNeu
         PictureBox1.Image = SaveBild
         PictureBox1.Refresh()
@@ -519,19 +529,24 @@ Datenübertragung_abgeschlossen:
         End If
 
         '   als Lng den kleinsten Wert nehmen
-        If DiffX >= DiffY Then
+        If DiffX >= Math.Abs(DiffY) Then
             ' The marker is always a square with the shorter side. Example: anchor (20,30) and
             ' cursor (120,90) give DiffX 100, DiffY 60 and a 60-pixel square at (20,30).
-            Lng = CType(DiffY, Short)
+            Lng = CType(Math.Abs(DiffY), Short)
         Else
             Lng = CType(DiffX, Short)
         End If
+        ' Dragged right-upwards or left-downwards, DiffY is negative and the square reaches up
+        ' from the lower corner; StartPosY is put back below.
+        If DiffY < 0 Then StartPosY = CType(StartPosY - Lng, Short)
         g = Graphics.FromImage(PictureBox1.Image)
-        g.DrawRectangle(New Pen(System.Drawing.Color.Red), CType(StartPosX, Integer), CType(StartPosY, Integer), CType(Lng, Integer), CType(Lng, Integer))
+        g.DrawRectangle(Pens.Red, CType(StartPosX, Integer), CType(StartPosY, Integer), CType(Lng, Integer), CType(Lng, Integer))
+        g.Dispose()
         PictureBox1.Refresh()
         LetzStartX = StartPosX
         LetzStartY = StartPosY
         LetzLng = Lng
+        If DiffY < 0 Then StartPosY = CType(StartPosY + Lng, Short)
 
         ' Restoring the anchor keeps later moves measured from the original press point, not from
         ' the swapped corner.
@@ -559,8 +574,7 @@ Datenübertragung_abgeschlossen:
         '   Fallunterscheidung bzgl. Aufhellung oder Abdunkelung
         Dim Wert As Short
         ' Only the direction counts. Each Scroll event changes the picture by a fixed +10 or -10,
-        ' however far the slider jumped. HWertAlt is shared with TrackBar2, so the comparison is
-        ' against the last value of either slider.
+        ' however far the slider jumped. HWertAlt holds this slider's last value.
         If CType(HWertAlt, Long) < TrPos Then
             Wert = CType(10, Short)
         Else
@@ -588,13 +602,13 @@ Datenübertragung_abgeschlossen:
         TrPos = CType(TrackBar2.Value, Byte)
         '   Fallunterscheidung bzgl. Aufhellung oder Abdunkelung
         Dim Wert As Short
-        ' Same rule as TrackBar1, using the shared HWertAlt.
-        If CType(HWertAlt, Long) < TrPos Then
+        ' Same rule as TrackBar1, with this slider's last value in KWertAlt.
+        If CType(KWertAlt, Long) < TrPos Then
             Wert = CType(10, Short)
         Else
             Wert = CType(-10, Short)
         End If
-        HWertAlt = CType(TrPos, Byte)
+        KWertAlt = CType(TrPos, Byte)
         P06_BildKontrastVerändern(PictureBox1.Image, Wert)
         PictureBox1.Refresh()
         Button7.Enabled = False
@@ -733,8 +747,9 @@ TestKopie:
         KzTrackBar = False
     End Sub
     Private Sub P04_BildSkalieren()
-        ' Lng is the side of the marked square. A click without dragging leaves it at 0 or at its
-        ' last value, and a Bitmap with width 0 throws ArgumentException.
+        ' Lng is the side of the marked square, LetzStartX/Y its corner as drawn. A click without
+        ' dragging leaves Lng at 0 or at its last value; with 0 nothing is cropped.
+        If Lng <= 0 Then Exit Sub
         Dim Bildraster As New Bitmap(CType(Lng, Integer), CType(Lng, Integer))
         Dim Bildspeicher As New Bitmap(200, 200)
         Dim g As Graphics
@@ -743,7 +758,7 @@ TestKopie:
         Faktor = CType(Lng / 200 * -1, Single)
         BildQ = PictureBox1.Image
         g = Graphics.FromImage(Bildraster)
-        g.DrawImage(BildQ, 0, 0, New Rectangle(StartPosX, StartPosY, Lng, Lng), GraphicsUnit.Pixel)
+        g.DrawImage(BildQ, 0, 0, New Rectangle(LetzStartX, LetzStartY, Lng, Lng), GraphicsUnit.Pixel)
         P12_BildSkalieren(Bildraster, Faktor, Bildspeicher)
         PictureBox1.Image = Bildspeicher
         PictureBox1.Refresh()
@@ -787,9 +802,11 @@ TestKopie:
         ' together with a trailing blank the loop keeps because Mid past the end returns "".
         z = Trim(x)
     End Sub
-    Private Sub P07_BildVerschiebenOderKopieren(ByVal q As String, ByVal z As String, ByVal Fu As Char)
+    Private Sub P07_BildVerschiebenOderKopieren(ByVal q As String, ByVal z As String, ByVal Fu As Char, ByRef Rc As Boolean)
         '   Bilddienstleistung verschieben/kopieren
         '   : Test auf Vorhandensein in der Zieldatei
+        ' Rc is True once the picture is copied or moved, False when Form14 gets "Nein".
+        Rc = False
         If System.IO.File.Exists(z) Then
             KzForm14Fu = "Form10"
             Dim NewForm14 As New Form14
@@ -804,6 +821,7 @@ TestKopie:
             ' source in place.
             My.Computer.FileSystem.DeleteFile(q)
         End If
+        Rc = True
     End Sub
     ''' <summary>
     ''' RC 0 means either the same-extension file exists or no variant was found. Otherwise RC is

@@ -67,37 +67,40 @@ Public Class Form11
 
         ' Reads every line to the end. Parameters with no matching Case are ignored, and a later
         ' duplicate overwrites an earlier one.
-        While ParmDatei.Peek() > -1
+        Try
+            While ParmDatei.Peek() > -1
 
-            Parmsatz = ParmDatei.ReadLine()
-            P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
-            Select Case Parameter
-                Case "Bildformat"
-                    ' The value is stored with a leading dot, so "png" becomes ".png".
-                    BildFormat = "." & ParmInhalt
-                Case "StandardLW"
-                    Standard_LW = ParmInhalt
-                Case "KzAusschl1"
-                    ' CType throws on text that is not a Boolean. The Byte cases below also throw
-                    ' on values outside 0 to 255.
-                    KzAusschl1 = CType(ParmInhalt, Boolean)
-                Case "KzAusschl2"
-                    KzAusschl2 = CType(ParmInhalt, Boolean)
-                Case "KzSleep1"
-                    KzSleep1 = CType(ParmInhalt, Byte)
-                Case "KzSleep2"
-                    KzSleep2 = CType(ParmInhalt, Byte)
-                Case "Bildausschnitt"
-                    Bildausschnitt = CType(ParmInhalt, Byte)
-                Case "HiGruFarbe"
-                    HiGruFarbe = CType(ParmInhalt, Byte)
-                Case "Directory"
-                    EEP_Directory = ParmInhalt
-            End Select
-            '               Im Strom 'ParmDatei' vorhandene Parameter-Sätze
-        End While
-        '               CASE-Behandlung und Standard-Parameter-Zuweisung
-        ParmDatei.Close()
+                Parmsatz = ParmDatei.ReadLine()
+                P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
+                Select Case Parameter
+                    Case "Bildformat"
+                        ' The value is stored with a leading dot, so "png" becomes ".png".
+                        BildFormat = "." & ParmInhalt
+                    Case "StandardLW"
+                        Standard_LW = ParmInhalt
+                    Case "KzAusschl1"
+                        ' CType throws on text that is not a Boolean. The Byte cases below also throw
+                        ' on values outside 0 to 255.
+                        KzAusschl1 = CType(ParmInhalt, Boolean)
+                    Case "KzAusschl2"
+                        KzAusschl2 = CType(ParmInhalt, Boolean)
+                    Case "KzSleep1"
+                        KzSleep1 = CType(ParmInhalt, Byte)
+                    Case "KzSleep2"
+                        KzSleep2 = CType(ParmInhalt, Byte)
+                    Case "Bildausschnitt"
+                        Bildausschnitt = CType(ParmInhalt, Byte)
+                    Case "HiGruFarbe"
+                        HiGruFarbe = CType(ParmInhalt, Byte)
+                    Case "Directory"
+                        EEP_Directory = ParmInhalt
+                End Select
+                '               Im Strom 'ParmDatei' vorhandene Parameter-Sätze
+            End While
+            '               CASE-Behandlung und Standard-Parameter-Zuweisung
+        Finally
+            ParmDatei.Close()
+        End Try
 
         Me.Button3.BackColor = System.Drawing.Color.Lime
         Me.Button4.BackColor = System.Drawing.Color.Lime
@@ -206,6 +209,7 @@ Public Class Form11
 
         ' Always writes the same file name, overwriting the previous image.
         bm_fore.Save(Pfad_ResuEx & "TempBild.png", System.Drawing.Imaging.ImageFormat.Png)
+        g_this.Dispose() : g_fore.Dispose() : bm_fore.Dispose()
 
         ' Only one capture per selection. Button2 now leads on instead of cancelling.
         Me.Button5.Enabled = False

@@ -76,43 +76,46 @@ Public Class Form12 ' UserModelle
         ' A missing Parameter.txt raises an exception here, and nothing catches it.
         inStream = File.OpenText(DSName)
 
-        Do While inStream.Peek > -1
+        Try
+            Do While inStream.Peek > -1
 
-            Parmsatz = inStream.ReadLine()
-            C1.P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
+                Parmsatz = inStream.ReadLine()
+                C1.P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
 
-            Select Case Parameter
+                Select Case Parameter
 
-                Case "Bildformat"
-                    ' The dot is added so the value matches the Case labels in P03.
-                    C1.BildFormat = "." & ParmInhalt
-                Case "StandardLW"
-                    C1.Standard_LW = ParmInhalt
+                    Case "Bildformat"
+                        ' The dot is added so the value matches the Case labels in P03.
+                        C1.BildFormat = "." & ParmInhalt
+                    Case "StandardLW"
+                        C1.Standard_LW = ParmInhalt
 
-                Case "KzAusschl1"
-                    C1.KzAusschl1 = ParmInhalt
-                Case "KzAusschl2"
-                    C1.KzAusschl2 = ParmInhalt
+                    Case "KzAusschl1"
+                        C1.KzAusschl1 = ParmInhalt
+                    Case "KzAusschl2"
+                        C1.KzAusschl2 = ParmInhalt
 
-                Case "KzSleep1"
-                    C1.KzSleep1 = ParmInhalt
-                Case "KzSleep2"
-                    C1.KzSleep2 = ParmInhalt
+                    Case "KzSleep1"
+                        C1.KzSleep1 = ParmInhalt
+                    Case "KzSleep2"
+                        C1.KzSleep2 = ParmInhalt
 
-                Case "Bildausschnitt"
-                    C1.Bildausschnitt = ParmInhalt
+                    Case "Bildausschnitt"
+                        C1.Bildausschnitt = ParmInhalt
 
-                Case "HiGruFarbe"
-                    C1.HiGruFarbe = ParmInhalt
+                    Case "HiGruFarbe"
+                        C1.HiGruFarbe = ParmInhalt
 
-                Case "Directory"
-                    C1.EEP_Directory = ParmInhalt
+                    Case "Directory"
+                        C1.EEP_Directory = ParmInhalt
 
-            End Select
+                End Select
 
-        Loop
+            Loop
 
-        inStream.Close()
+        Finally
+            inStream.Close()
+        End Try
 
 #End Region
 
@@ -496,7 +499,7 @@ Public Class Form12 ' UserModelle
 
             Do
 
-                Label1.Text = (Dateiliste.Length - Ind1 + 1).ToString
+                Label1.Text = (Dateiliste.Length - Ind1).ToString
                 Label1.Refresh()
 
                 Try
@@ -727,8 +730,8 @@ Anfang:
                 WinkelEx2 = 360 - Prozgrad
                 WinkelEx1 = Prozgrad + 270
                 If WinkelEx1 >= 360 Then WinkelEx1 = WinkelEx1 - 360
-                Graf.FillPie(New SolidBrush(Color.Red), Rec, 270, Prozgrad)
-                Graf.FillPie(New SolidBrush(Color.Lime), Rec, WinkelEx1, WinkelEx2)
+                Graf.FillPie(Brushes.Red, Rec, 270, Prozgrad)
+                Graf.FillPie(Brushes.Lime, Rec, WinkelEx1, WinkelEx2)
                 PictureBox1.Image = PicBi
                 PictureBox1.Refresh()
 
@@ -804,6 +807,7 @@ Anfang:
         Else
             Buffer.Save(C1.EEP_ModellOrdner & "\" & C1.BildIniBi(Pointer) & ".png", Imaging.ImageFormat.Png)
         End If
+        BildGrü.Dispose() : BildMem.Dispose() : Buffer.Dispose()
 
         ProgressBar1.Value = Pointer
 
@@ -918,11 +922,12 @@ Anfang:
             FS = New FileStream(C1.EEP_ModellOrdner & "\" & FileSNa, FileMode.Open)
             Image = New Bitmap(FS)
 
-            FS.Close()
-
             Graf = Graphics.FromImage(BildNeu)
             Graf.DrawImage(Image, 0, 0, _
                   New Rectangle(BildStartX, BildStartY, BildMass, BildMass), GraphicsUnit.Pixel)
+            Graf.Dispose() : Image.Dispose()
+
+            FS.Close()
 
             C1.P12_BildSkalieren(BildNeu, SkalFaktor, Ausschnitt)
 
@@ -930,7 +935,7 @@ Anfang:
             ' every image.
             If Not C1.ZiOrd_Ind = 0 Then C1.P17_ZielOrdnerBestimmen(Shortname)
 
-            DSName = C1.ResuEx_ModellOrdner & "\" & FileSNa
+            DSName = C1.ResuEx_ModellOrdner & "\" & Shortname & C1.BildFormat
             DSPfad = C1.ResuEx_ModellOrdner
 
             If Not Directory.Exists(DSPfad) Then   ' Neuanlage ResuEx-Ordner
@@ -943,10 +948,10 @@ Anfang:
             If C1.KzForm14Global Then GoTo Sprung4
 
             If File.Exists(DSName) Then
-                Form14.CheckBox1.Enabled = True
-                Form14.CheckBox1.Visible = True
-                C1.KzForm14Fu = "Form12"
                 Fo14 = New Form14()
+                Fo14.CheckBox1.Enabled = True
+                Fo14.CheckBox1.Visible = True
+                C1.KzForm14Fu = "Form12"
                 Fo14.ShowDialog()
             Else
                 GoTo Sprung4

@@ -95,13 +95,14 @@ Public Class Form13
                     Catch Exception1 As Exception
                         Continue For
                     End Try
-                    ' Only files whose extension is exactly ".Rsx" are kept. The String comparison
-                    ' is case-sensitive, so ".rsx" or ".RSX" files are deleted.
-                    If _File(_i).Extension = ".Rsx" Then Continue For
+                    ' Only files whose extension is ".Rsx", in any letter case, are kept.
+                    If String.Equals(_File(_i).Extension, ".Rsx", StringComparison.OrdinalIgnoreCase) Then Continue For
 
                     Try
                         My.Computer.FileSystem.DeleteFile(ResuEx_ModellOrdner & "\" & _Dateiname)
                     Catch Exception1 As Exception
+                        ' A file that could not be deleted is not counted.
+                        Continue For
                     End Try
                     Zaehler += 1
                     Label1.Text = Zaehler.ToString("00000")

@@ -89,23 +89,26 @@ Public Class Form16
         End If
         Dim objReader As IO.StreamReader = IO.File.OpenText(DSName)
         ' Unknown keys are ignored. Values for flags and bytes must convert with CBool or CByte,
-        ' or loading throws.
-        Do While objReader.Peek() > -1
-            Parmsatz = objReader.ReadLine
-            Call P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
-            Select Case Parameter
-                Case "Bildformat" : BildFormat = "." & ParmInhalt
-                Case "StandardLW" : Standard_LW = ParmInhalt
-                Case "KzAusschl1" : KzAusschl1 = CBool(ParmInhalt)
-                Case "KzAusschl2" : KzAusschl2 = CBool(ParmInhalt)
-                Case "KzSleep1" : KzSleep1 = CByte(ParmInhalt)
-                Case "KzSleep2" : KzSleep2 = CByte(ParmInhalt)
-                Case "Bildausschnitt" : Bildausschnitt = CByte(ParmInhalt)
-                Case "HiGruFarbe" : HiGruFarbe = CByte(ParmInhalt)
-                Case "Directory" : EEP_Directory = ParmInhalt
-            End Select
-        Loop
-        objReader.Close()
+        ' or loading throws, and the file is closed all the same.
+        Try
+            Do While objReader.Peek() > -1
+                Parmsatz = objReader.ReadLine
+                Call P93_ParmSeparieren(Parmsatz, Parameter, ParmInhalt)
+                Select Case Parameter
+                    Case "Bildformat" : BildFormat = "." & ParmInhalt
+                    Case "StandardLW" : Standard_LW = ParmInhalt
+                    Case "KzAusschl1" : KzAusschl1 = CBool(ParmInhalt)
+                    Case "KzAusschl2" : KzAusschl2 = CBool(ParmInhalt)
+                    Case "KzSleep1" : KzSleep1 = CByte(ParmInhalt)
+                    Case "KzSleep2" : KzSleep2 = CByte(ParmInhalt)
+                    Case "Bildausschnitt" : Bildausschnitt = CByte(ParmInhalt)
+                    Case "HiGruFarbe" : HiGruFarbe = CByte(ParmInhalt)
+                    Case "Directory" : EEP_Directory = ParmInhalt
+                End Select
+            Loop
+        Finally
+            objReader.Close()
+        End Try
 
         ' Dauer - Ausschluss - Modelle einlesen
         '--------------------------------------
@@ -147,6 +150,9 @@ Public Class Form16
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         x = 0 : y = 0 : n = 0
+        ' A new search after the options dialog starts afresh, as at Load.
+        EEP_ReUpInd = 0 : EEP_RessInd = 0 : EEPModell_Ind = 0 : EEPModNeu_Ind = 0 : Ausschl_Ind = 0
+        ListView1.Clear()
 
         Button1.BackColor = Color.Khaki : Button1.Enabled = False
 
@@ -312,7 +318,7 @@ Test20:
         ' One bar covers both scans: P03 sets values 0 to EEP_ReUpInd - 1, and P04 continues at
         ' EEP_ReUpInd - 1 + y. Example: 3 Unp and 5 Res folders give Maximum 6, P03 shows 0..2,
         ' P04 shows 2..6.
-        ProgressBar1.Maximum = EEP_RessInd - 1 + (EEP_ReUpInd - 1) : ProgressBar1.Value = 0
+        ProgressBar1.Maximum = Math.Max(0, EEP_RessInd - 1 + (EEP_ReUpInd - 1)) : ProgressBar1.Value = 0
         mi = 0
 Test0:
         ProgressBar1.Value = CInt(mi)
@@ -321,7 +327,7 @@ Test0:
         Try
             Datien = verzErg.GetFiles()
         Catch excep As Exception
-            GoTo Test1
+            GoTo Test2
         End Try
         If Datien.Length = 0 Then GoTo Test1
         x = 0
@@ -369,6 +375,7 @@ Test10:
 Test1:
         x = x + 1
         If x < Datien.Length Then GoTo Test5
+Test2:
         mi = mi + 1
         If mi < EEP_ReUpInd Then GoTo Test0
 
@@ -384,14 +391,14 @@ Test1:
         Datien = Nothing : Biname = Nothing : Bianam = Nothing : y = 0
 
 Test5:
-        ProgressBar1.Value = EEP_ReUpInd - 1 + y
+        ProgressBar1.Value = Math.Max(0, EEP_ReUpInd - 1 + y)
 
         ' alle Files einlesen
         verzErg = New System.IO.DirectoryInfo(Pfad_EEP & EEP_RessOrdner(y))
         Try
             Datien = verzErg.GetFiles()
         Catch excep As Exception
-            GoTo Test15
+            GoTo Test16
         End Try
         If Datien.Length = 0 Then GoTo Test16
         x = 0
@@ -441,7 +448,7 @@ Test16:
         If y < EEP_RessInd Then GoTo Test5
 
         Me.Cursor = Cursors.Default
-        Label3.Visible = True : Label3.Text = (EEPModell_Ind - 1).ToString
+        Label3.Visible = True : Label3.Text = EEPModell_Ind.ToString
 
     End Sub
 
@@ -458,7 +465,7 @@ Test16:
 
         x = 0
         Label1.Text = "Fehlende Modelle ermitteln"
-        ProgressBar1.Maximum = EEPModell_Ind - 1
+        ProgressBar1.Maximum = Math.Max(0, EEPModell_Ind - 1)
         ProgressBar1.Value = 0 : ProgressBar1.Refresh()
 Test10:
         ' Unused slots are skipped.

@@ -69,39 +69,42 @@ Public Class Form20
         Dim x As String
         Dim k, n As Short
 
-        'Überschrift schreiben
-        x = Nothing
-        ' All header lines are written first, and x keeps the last one.
-        For k = 0 To C1.UebSchr_Ind - 1
-            x = C1.UebSchr(k)
-            sw.WriteLine(x)
-        Next
-
-        For n = 0 To C1.MoZu_Ind - 1
-
-            ' Rows are grouped by the first 8 characters of the EEP folder. A header line is
-            ' written before each new group. For the first row, x still holds the last header line
-            ' from the loop above.
-            If Mid$(C1.MoZuEEP(n), 1, 8) <> Mid$(x, 1, 8) Then           'erste 8 Stellen
-                x = Space(176)                                          'neueKategorie
-                x = C1.UebSchr(1)
+        ' The file is closed even if writing fails.
+        Try
+            'Überschrift schreiben
+            x = Nothing
+            ' All header lines are written first, and x keeps the last one.
+            For k = 0 To C1.UebSchr_Ind - 1
+                x = C1.UebSchr(k)
                 sw.WriteLine(x)
-            End If
+            Next
 
-            ' This is a fixed-width line of 176 characters. The Mid statement overwrites in place
-            ' and cuts off longer values: EEP 1-50, filter 51-60, category 61-62, text 64-98,
-            ' target 101-175.
-            x = Space(176)
-            Mid(x, 1, 50) = C1.MoZuEEP(n)
-            Mid(x, 51, 10) = C1.MoZuFil(n)
-            Mid(x, 61, 2) = C1.MoZuKat(n)
-            Mid(x, 64, 35) = C1.MoZuTxt(n)
-            Mid(x, 101, 75) = C1.MoZuRes(n)
+            For n = 0 To C1.MoZu_Ind - 1
 
-            sw.WriteLine(x, System.Text.Encoding.ASCII)
-        Next
+                ' Rows are grouped by the first 8 characters of the EEP folder. A header line is
+                ' written before each new group. For the first row, x still holds the last header line
+                ' from the loop above.
+                If Mid$(C1.MoZuEEP(n), 1, 8) <> Mid$(x, 1, 8) Then           'erste 8 Stellen
+                    x = Space(176)                                          'neueKategorie
+                    x = C1.UebSchr(1)
+                    sw.WriteLine(x)
+                End If
 
-        sw.Close()
+                ' This is a fixed-width line of 176 characters. The Mid statement overwrites in place
+                ' and cuts off longer values: EEP 1-50, filter 51-60, category 61-62, text 64-98,
+                ' target 101-175.
+                x = Space(176)
+                Mid(x, 1, 50) = C1.MoZuEEP(n)
+                Mid(x, 51, 10) = C1.MoZuFil(n)
+                Mid(x, 61, 2) = C1.MoZuKat(n)
+                Mid(x, 64, 35) = C1.MoZuTxt(n)
+                Mid(x, 101, 75) = C1.MoZuRes(n)
+
+                sw.WriteLine(x)
+            Next
+        Finally
+            sw.Close()
+        End Try
         MessageBox.Show("Die Zuordnungs-Tabelle der EEP-Ordner zu den ResuEx-Ordnern wurde gespeichert! ", _
                         "Hinweis", _
                         MessageBoxButtons.OK, MessageBoxIcon.Information, _
