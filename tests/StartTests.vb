@@ -60,14 +60,13 @@ Public Class StartTests
             {"Signale\Formsignale", {New Point(0, 100), New Point(100, 0)}},
             {"Signale\Lichtsignale", {New Point(50, 50), New Point(50, 50)}}}
         For Each Zug In Zuege
-            Bild(Zug.Key, "Signal.png", Color.Blue)
-            Using b As New Bitmap(Path.Combine(Katalog(Zug.Key), "Signal.png"))
+            Directory.CreateDirectory(Katalog(Zug.Key))
+            Using b As New Bitmap(100, 100)
                 Using g As Graphics = Graphics.FromImage(b)
-                    g.FillRectangle(Brushes.Red, 0, 0, 50, 50)
+                    g.Clear(Color.Blue) : g.FillRectangle(Brushes.Red, 0, 0, 50, 50)
                 End Using
                 b.Save(Path.Combine(Katalog(Zug.Key), "Rot.png"), Imaging.ImageFormat.Png)
             End Using
-            File.Delete(Path.Combine(Katalog(Zug.Key), "Signal.png"))
             Using d As New Dialoge
                 Bearbeiten(d, Zug.Key, 0, Sub(Bearbeitung)
                                              Dim Maus = Sub(Art As String, p As Point) GetType(Control).GetMethod(Art, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bearbeitung.PictureBox1, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
