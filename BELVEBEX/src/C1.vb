@@ -556,7 +556,6 @@ Public Class C1
         Next i
 
         Dim x, y As Integer
-        Dim bm As System.Drawing.Bitmap
         Dim bmd As System.Drawing.Imaging.BitmapData
         Dim rct As System.Drawing.Rectangle
         Dim offset As Integer
@@ -565,8 +564,7 @@ Public Class C1
         Dim b As Byte, g As Byte, r As Byte
 
         rct = New System.Drawing.Rectangle(0, 0, Bild.Width, Bild.Height)
-        bm = Bild
-        bmd = bm.LockBits(rct, System.Drawing.Imaging.ImageLockMode.ReadWrite, _
+        bmd = Bild.LockBits(rct, System.Drawing.Imaging.ImageLockMode.ReadWrite, _
                                            System.Drawing.Imaging.PixelFormat.Format24bppRgb)
         ' Locked at 24 bits per pixel, a row holds Width * 3 bytes plus padding up to Stride,
         ' a multiple of 4. offset skips that padding at each row end: width 5 gives 15 bytes,
@@ -611,17 +609,16 @@ Public Class C1
         For i = 0 To 255
             pix = CInt(Math.Round((i - 128) * KontWert) + 128)
             If pix > 255 Then
-                Kontrastpuffer(i) = CInt(255)
+                Kontrastpuffer(i) = 255
             ElseIf pix < 0 Then
-                Kontrastpuffer(i) = CInt(0)
+                Kontrastpuffer(i) = 0
             Else
-                Kontrastpuffer(i) = CInt(pix)
+                Kontrastpuffer(i) = pix
             End If
         Next
 
         Dim x As Integer
         Dim y As Integer
-        Dim bm As System.Drawing.Bitmap
         Dim bmd As System.Drawing.Imaging.BitmapData
         Dim rct As System.Drawing.Rectangle
         Dim offset As Integer
@@ -632,8 +629,7 @@ Public Class C1
         Dim r As Byte
 
         rct = New System.Drawing.Rectangle(0, 0, Bild.Width, Bild.Height)
-        bm = Bild
-        bmd = bm.LockBits(rct, System.Drawing.Imaging.ImageLockMode.ReadWrite, _
+        bmd = Bild.LockBits(rct, System.Drawing.Imaging.ImageLockMode.ReadWrite, _
                                            System.Drawing.Imaging.PixelFormat.Format24bppRgb)
         ' Same row padding rule as in P05.
         offset = bmd.Stride - Bild.Width * 3
@@ -1826,28 +1822,18 @@ closlp:
     Public Shared Sub P94_ParameterSpeichern()
         Dim fs As New FileStream(Pfad_ResuEx & "Einstellungen\Parameter.txt", FileMode.Create)
         '
-        Dim sw As Object = New StreamWriter(fs)
-        Dim ParmInhalt = "Bildformat=" & Mid(BildFormat, 2, 3)
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "StandardLW=" & Standard_LW
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "KzAusschl1=" & KzAusschl1
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "KzAusschl2=" & KzAusschl2
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "KzModGrp=" & KzModGrp
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "KzSleep1=" & KzSleep1.ToString("0")
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "KzSleep2=" & KzSleep2.ToString("0")
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "Bildausschnitt=" & Bildausschnitt.ToString("0")
-        sw.WriteLine(ParmInhalt)
-        ParmInhalt = "HiGruFarbe=" & HiGruFarbe.ToString("0")
-        sw.WriteLine(ParmInhalt)
+        Dim sw As New StreamWriter(fs)
+        sw.WriteLine("Bildformat=" & Mid(BildFormat, 2, 3))
+        sw.WriteLine("StandardLW=" & Standard_LW)
+        sw.WriteLine("KzAusschl1=" & KzAusschl1)
+        sw.WriteLine("KzAusschl2=" & KzAusschl2)
+        sw.WriteLine("KzModGrp=" & KzModGrp)
+        sw.WriteLine("KzSleep1=" & KzSleep1.ToString("0"))
+        sw.WriteLine("KzSleep2=" & KzSleep2.ToString("0"))
+        sw.WriteLine("Bildausschnitt=" & Bildausschnitt.ToString("0"))
+        sw.WriteLine("HiGruFarbe=" & HiGruFarbe.ToString("0"))
         If EEP_Directory <> Nothing Then
-            ParmInhalt = "Directory=" & EEP_Directory
-            sw.WriteLine(ParmInhalt)
+            sw.WriteLine("Directory=" & EEP_Directory)
         End If
         sw.Close()
     End Sub

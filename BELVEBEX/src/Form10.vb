@@ -475,14 +475,13 @@ Datenübertragung_abgeschlossen:
         End If
 
         '   jetzt eine Kopie vom Bild herstellen
-        Dim BildAlt, BildNeu As Image
+        Dim BildAlt As Image
         Dim InputFile As New System.IO.FileStream(Pfad_ResuEx & "TempBild.bmp", System.IO.FileMode.Open)
         Dim g As Graphics
         BildAlt = New Bitmap(InputFile)
         InputFile.Close()
-        BildNeu = BildAlt
         SaveBild.Dispose()
-        SaveBild = BildNeu
+        SaveBild = BildAlt
         PictureBox1.Image = SaveBild
         PictureBox1.Refresh()
         AktX = CType(e.X, Short)
@@ -504,8 +503,8 @@ Datenübertragung_abgeschlossen:
         '   zunächst x und y vergleichen
         If AktX >= StartPosX Then
             '   Differenz feststellen
-            DiffX = CType(AktX - StartPosX, Short)
-            DiffY = CType(AktY - StartPosY, Short)
+            DiffX = AktX - StartPosX
+            DiffY = AktY - StartPosY
             SaveX = -1
             '   x und y vertauschen
         Else
@@ -520,11 +519,11 @@ Datenübertragung_abgeschlossen:
             AktY = SaveY
             '   erneut vergleichen
             If AktX >= StartPosX Then
-                DiffX = CType(AktX - StartPosX, Short)
-                DiffY = CType(AktY - StartPosY, Short)
+                DiffX = AktX - StartPosX
+                DiffY = AktY - StartPosY
             Else
-                DiffX = CType(StartPosX - AktX, Short)
-                DiffY = CType(StartPosY - AktY, Short)
+                DiffX = StartPosX - AktX
+                DiffY = StartPosY - AktY
             End If
         End If
 
@@ -532,21 +531,21 @@ Datenübertragung_abgeschlossen:
         If DiffX >= Math.Abs(DiffY) Then
             ' The marker is always a square with the shorter side. Example: anchor (20,30) and
             ' cursor (120,90) give DiffX 100, DiffY 60 and a 60-pixel square at (20,30).
-            Lng = CType(Math.Abs(DiffY), Short)
+            Lng = Math.Abs(DiffY)
         Else
-            Lng = CType(DiffX, Short)
+            Lng = DiffX
         End If
         ' Dragged right-upwards or left-downwards, DiffY is negative and the square reaches up
         ' from the lower corner; StartPosY is put back below.
-        If DiffY < 0 Then StartPosY = CType(StartPosY - Lng, Short)
+        If DiffY < 0 Then StartPosY = StartPosY - Lng
         g = Graphics.FromImage(PictureBox1.Image)
-        g.DrawRectangle(Pens.Red, CType(StartPosX, Integer), CType(StartPosY, Integer), CType(Lng, Integer), CType(Lng, Integer))
+        g.DrawRectangle(Pens.Red, StartPosX, StartPosY, Lng, Lng)
         g.Dispose()
         PictureBox1.Refresh()
         LetzStartX = StartPosX
         LetzStartY = StartPosY
         LetzLng = Lng
-        If DiffY < 0 Then StartPosY = CType(StartPosY + Lng, Short)
+        If DiffY < 0 Then StartPosY = StartPosY + Lng
 
         ' Restoring the anchor keeps later moves measured from the original press point, not from
         ' the swapped corner.
@@ -575,12 +574,12 @@ Datenübertragung_abgeschlossen:
         Dim Wert As Short
         ' Only the direction counts. Each Scroll event changes the picture by a fixed +10 or -10,
         ' however far the slider jumped. HWertAlt holds this slider's last value.
-        If CType(HWertAlt, Long) < TrPos Then
-            Wert = CType(10, Short)
+        If HWertAlt < TrPos Then
+            Wert = 10
         Else
-            Wert = CType(-10, Short)
+            Wert = -10
         End If
-        HWertAlt = CType(TrPos, Byte)
+        HWertAlt = TrPos
         P05_BildHelligkeitVerändern(PictureBox1.Image, Wert)
         PictureBox1.Refresh()
         Button7.Enabled = False
@@ -603,12 +602,12 @@ Datenübertragung_abgeschlossen:
         '   Fallunterscheidung bzgl. Aufhellung oder Abdunkelung
         Dim Wert As Short
         ' Same rule as TrackBar1, with this slider's last value in KWertAlt.
-        If CType(KWertAlt, Long) < TrPos Then
-            Wert = CType(10, Short)
+        If KWertAlt < TrPos Then
+            Wert = 10
         Else
-            Wert = CType(-10, Short)
+            Wert = -10
         End If
-        KWertAlt = CType(TrPos, Byte)
+        KWertAlt = TrPos
         P06_BildKontrastVerändern(PictureBox1.Image, Wert)
         PictureBox1.Refresh()
         Button7.Enabled = False
@@ -750,7 +749,7 @@ TestKopie:
         ' Lng is the side of the marked square, LetzStartX/Y its corner as drawn. A click without
         ' dragging leaves Lng at 0 or at its last value; with 0 nothing is cropped.
         If Lng <= 0 Then Exit Sub
-        Dim Bildraster As New Bitmap(CType(Lng, Integer), CType(Lng, Integer))
+        Dim Bildraster As New Bitmap(Lng, Lng)
         Dim Bildspeicher As New Bitmap(200, 200)
         Dim g As Graphics
         Dim Faktor As Single

@@ -671,7 +671,7 @@ Test10:
     ''' KzAusschl1 is set. "???" rows join when KzAusschl2 is set and they are not listed yet.
     ''' </summary>
     Private Sub P12_AusnahmenVerwalten()
-        Dim Ausschluss As String, f As System.IO.FileStream, sw As Object, ns As Integer, n As Integer
+        Dim Ausschluss As String, f As System.IO.FileStream, sw As System.IO.StreamWriter, ns As Integer, n As Integer
         ' Modelle, die zuvor automatisch nicht berücksichtigt wurden, entsprechend der Benutzervorgaben
         ' behandeln
         ' Benutzervorgabe durch Auswahlfeld bzw. Dauer-Ausschluss?

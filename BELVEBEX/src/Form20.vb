@@ -64,7 +64,7 @@ Public Class Form20
         'Neue Tabelle ModZuord.txt als Ersatz für ModZuFE.txt öffnen und rausschreiben
 
         Dim fs As System.IO.FileStream = New System.IO.FileStream(C1.Pfad_ResuEx & "ModZuord.txt", System.IO.FileMode.Create)
-        Dim sw As Object = New System.IO.StreamWriter(fs)
+        Dim sw As New System.IO.StreamWriter(fs)
 
         Dim x As String
         Dim k, n As Short
