@@ -663,18 +663,18 @@ Public Class C1
     ''' </summary>
     Public Shared Sub P07_KatalogZuordnungenEinlesen()
         ' Verwendung.....................................
-        Dim IniFileNa As String
+        Dim ZuordDatei As String
         '
         ' Die Datei ModZuord.txt wird eröffnet und eingelesen ............................
-        IniFileNa = Pfad_ResuEx & "ModZuord.txt"
-        Dim ReaderText As New System.IO.StreamReader(IniFileNa)
+        ZuordDatei = Pfad_ResuEx & "ModZuord.txt"
+        Dim ReaderText As New System.IO.StreamReader(ZuordDatei)
         Dim Titelzeile As Boolean = True
         Do While ReaderText.Peek() > -1
-            Dim Exitsatz = ReaderText.ReadLine()
+            Dim Zeile = ReaderText.ReadLine()
             ' Überschriften (Zeilen mit "-") behandeln
-            If Mid(Exitsatz, 1, 1) = "-" Then
+            If Mid(Zeile, 1, 1) = "-" Then
                 If Titelzeile = True Then
-                    UebSchr(UebSchr_Ind) = Exitsatz
+                    UebSchr(UebSchr_Ind) = Zeile
                     UebSchr_Ind = UebSchr_Ind + 1
                     If UebSchr_Ind > UebSchr_Dim Then
                         UebSchr_Dim = UebSchr_Dim + 1
@@ -693,13 +693,13 @@ Public Class C1
                     ReDim Preserve MoZuRes(MoZu_Dim)
                 End If
                 '
-                MoZuEEP(MoZu_Ind) = Trim(Mid(Exitsatz, 1, 50))
-                MoZuFil(MoZu_Ind) = Trim(Mid(Exitsatz, 51, 10))
+                MoZuEEP(MoZu_Ind) = Trim(Mid(Zeile, 1, 50))
+                MoZuFil(MoZu_Ind) = Trim(Mid(Zeile, 51, 10))
                 ' Kept untrimmed as two characters so P17 can compare it with a category
                 ' formatted as "00".
-                MoZuKat(MoZu_Ind) = Mid(Exitsatz, 61, 2)
-                MoZuTxt(MoZu_Ind) = Mid(Exitsatz, 64, 35)
-                MoZuRes(MoZu_Ind) = Trim(Mid(Exitsatz, 101, 75))
+                MoZuKat(MoZu_Ind) = Mid(Zeile, 61, 2)
+                MoZuTxt(MoZu_Ind) = Mid(Zeile, 64, 35)
+                MoZuRes(MoZu_Ind) = Trim(Mid(Zeile, 101, 75))
                 MoZu_Ind = MoZu_Ind + 1
                 Titelzeile = False
             End If
@@ -839,7 +839,7 @@ REDU1:
         Dim ObGrenze As Integer        '   Obere Grenze
         Dim SuchIndex As Integer       '   aktueller Index
         Dim Schritt As Integer         '   aktuelle Schrittweite
-        Dim TeilString As Byte
+        Dim TeilLaenge As Byte
         Dim myentry As String
         ' Bildnamen umwandeln in einheitliches Format - dasselbe wie bei Modellaufb.-Sub
         Dim Tmp0 As String = Nothing
@@ -888,8 +888,8 @@ REDU1:
             If ObGrenze <= 3 And KzModGrp = True Then
                 Rc = False
                 For i = 0 To ObGrenze
-                    TeilString = Len(Trim(BldTab(i)))
-                    If Mid(SuchName, 1, TeilString) = Trim(BldTab(i)) Then Rc = True
+                    TeilLaenge = Len(Trim(BldTab(i)))
+                    If Mid(SuchName, 1, TeilLaenge) = Trim(BldTab(i)) Then Rc = True
                 Next
                 Exit Do
 
@@ -940,32 +940,32 @@ REDU1:
 
 ModuGruppenRest:
             If SuchIndex <= BldTab_Ind - 2 Then
-                TeilString = Len(Trim(BldTab(SuchIndex + 1)))
-                If Mid(SuchName, 1, TeilString) = Trim(BldTab(SuchIndex + 1)) Then
+                TeilLaenge = Len(Trim(BldTab(SuchIndex + 1)))
+                If Mid(SuchName, 1, TeilLaenge) = Trim(BldTab(SuchIndex + 1)) Then
                     Rc = True
                     Exit Do
                 End If
             End If
 
             If SuchIndex <= BldTab_Ind - 3 Then
-                TeilString = Len(Trim(BldTab(SuchIndex + 2)))
-                If Mid(SuchName, 1, TeilString) = Trim(BldTab(SuchIndex + 2)) Then
+                TeilLaenge = Len(Trim(BldTab(SuchIndex + 2)))
+                If Mid(SuchName, 1, TeilLaenge) = Trim(BldTab(SuchIndex + 2)) Then
                     Rc = True
                     Exit Do
                 End If
             End If
 
             If SuchIndex > 0 Then
-                TeilString = Len(Trim(BldTab(SuchIndex - 1)))
-                If Mid(SuchName, 1, TeilString) = Trim(BldTab(SuchIndex - 1)) Then
+                TeilLaenge = Len(Trim(BldTab(SuchIndex - 1)))
+                If Mid(SuchName, 1, TeilLaenge) = Trim(BldTab(SuchIndex - 1)) Then
                     Rc = True
                     Exit Do
                 End If
             End If
 
             If SuchIndex > 1 Then
-                TeilString = Len(Trim(BldTab(SuchIndex - 2)))
-                If Mid(SuchName, 1, TeilString) = Trim(BldTab(SuchIndex - 2)) Then
+                TeilLaenge = Len(Trim(BldTab(SuchIndex - 2)))
+                If Mid(SuchName, 1, TeilLaenge) = Trim(BldTab(SuchIndex - 2)) Then
                     Rc = True
                     Exit Do
                 End If
@@ -976,21 +976,21 @@ ModuGruppenRest:
 ModuGruppenSuche:
             ' Only as many leading characters of SuchName as the entry holds are compared,
             ' which is what makes an entry a group prefix.
-            TeilString = Len(Trim(BldTab(SuchIndex)))
-            If Mid(SuchName, 1, TeilString) = Trim(BldTab(SuchIndex)) Then
+            TeilLaenge = Len(Trim(BldTab(SuchIndex)))
+            If Mid(SuchName, 1, TeilLaenge) = Trim(BldTab(SuchIndex)) Then
                 Rc = True
                 Exit Do
             End If
 
             If Schritt > 1 Then Schritt = CInt(Math.Ceiling(Schritt / 2)) Else Schritt = 0
-            If Mid(SuchName, 1, TeilString) < Trim(BldTab(SuchIndex)) Then
+            If Mid(SuchName, 1, TeilLaenge) < Trim(BldTab(SuchIndex)) Then
                 SuchIndex = SuchIndex - Schritt
                 ' The index is clamped at 0 and at ObGrenze.
                 If SuchIndex < 0 Then
                     SuchIndex = 0
                 End If
                 Continue Do
-            ElseIf Mid(SuchName, 1, TeilString) > Trim(BldTab(SuchIndex)) Then
+            ElseIf Mid(SuchName, 1, TeilLaenge) > Trim(BldTab(SuchIndex)) Then
                 SuchIndex = SuchIndex + Schritt
                 If SuchIndex > ObGrenze Then SuchIndex = ObGrenze
                 Continue Do
@@ -1074,7 +1074,7 @@ ModuEinzelSuche:
         ' the first ".3dm" in the path with ".ini". The first line starting "Name_GER" is
         ' parsed by P14. A missing file, or no such line, falls back to BiNa; only FU "E"
         ' shows a message. The file is read in the system's ANSI code page (Encoding.Default).
-        Dim outFile As System.IO.StreamReader
+        Dim IniReader As System.IO.StreamReader
         Dim index As Short : Dim PruefIni As String = Nothing
         '
         ' ... zur Ermittlung der Ini-Datei .......................................................
@@ -1097,20 +1097,20 @@ ModuEinzelSuche:
 
 INILESEN:
         ' Ini-Datei öffnen und nach "Name_GER" durchsuchen
-        outFile = New System.IO.StreamReader(path, System.Text.Encoding.Default)
-        Do While outFile.Peek() > -1
-            PruefIni = outFile.ReadLine()
+        IniReader = New System.IO.StreamReader(path, System.Text.Encoding.Default)
+        Do While IniReader.Peek() > -1
+            PruefIni = IniReader.ReadLine()
             If Mid(PruefIni, 1, 8) = "Name_GER" Then
                 ' P14 sets EEP_IniName itself, including its own fallback to BiNa.
                 Call P14_IniNamenSeparieren(FU, PruefIni, BiNa)
                 GoTo INIENDE
             End If
         Loop
-        outFile.Close()
+        IniReader.Close()
         GoTo FEHLE
 
 INIENDE:
-        outFile.Close()
+        IniReader.Close()
         Exit Sub                                                   ' Subroutine und Prozess verlassen, alles OK
 
 FEHLE:

@@ -10,7 +10,7 @@ Public Class Form13
     End Sub
 
     ' Programmende
-    Private Sub Form12_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form13_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' P99_ProgrammEnde sets KzEnde before calling Close, and Close raises FormClosed. This
         ' check stops that second call from running P99_ProgrammEnde again.
         If KzEnde Then Return
@@ -63,43 +63,43 @@ Public Class Form13
     Private Sub P01_ModellBilderlöschen()
         Me.Cursor = Cursors.WaitCursor
 
-        Dim _DirInfo As System.IO.DirectoryInfo
-        Dim _File() As System.IO.FileInfo = Nothing
-        Dim _Dateiname As String
-        Dim _Ok As Boolean = True
+        Dim Ordner As System.IO.DirectoryInfo
+        Dim Dateien() As System.IO.FileInfo = Nothing
+        Dim Dateiname As String
+        Dim Ok As Boolean = True
 
         ' Verzeichnis öffnen und alle Dateien ermitteln
-        _DirInfo = New System.IO.DirectoryInfo(ResuEx_ModellOrdner)
+        Ordner = New System.IO.DirectoryInfo(ResuEx_ModellOrdner)
         Try
             ' GetFiles throws if the folder is missing or cannot be read, and that counts as a
             ' failure. It lists only the top level, so subfolders are never touched.
-            _File = _DirInfo.GetFiles()
+            Dateien = Ordner.GetFiles()
         Catch ex As Exception
-            _Ok = False
+            Ok = False
         End Try
 
         ' Alle Dateien außer *.Rsx löschen
-        If _Ok Then
+        If Ok Then
             ' An empty folder is treated as a failure. The message is shown and KzFehler is set.
-            If _File.Length = 0 Then
-                _Ok = False
+            If Dateien.Length = 0 Then
+                Ok = False
             Else
-                Dim _i As Int16 = 0
+                Dim i As Int16 = 0
                 Label1.Visible = True
                 Label2.Visible = True
                 ' The Int16 index limits the loop to 32767 files. A folder holding more than 32768
                 ' files makes CType throw OverflowException.
-                For _i = 0 To CType(_File.Length - 1, Int16)
+                For i = 0 To CType(Dateien.Length - 1, Int16)
                     Try
-                        _Dateiname = _File(_i).Name
+                        Dateiname = Dateien(i).Name
                     Catch Exception1 As Exception
                         Continue For
                     End Try
                     ' Only files whose extension is ".Rsx", in any letter case, are kept.
-                    If String.Equals(_File(_i).Extension, ".Rsx", StringComparison.OrdinalIgnoreCase) Then Continue For
+                    If String.Equals(Dateien(i).Extension, ".Rsx", StringComparison.OrdinalIgnoreCase) Then Continue For
 
                     Try
-                        My.Computer.FileSystem.DeleteFile(ResuEx_ModellOrdner & "\" & _Dateiname)
+                        My.Computer.FileSystem.DeleteFile(ResuEx_ModellOrdner & "\" & Dateiname)
                     Catch Exception1 As Exception
                         ' A file that could not be deleted is not counted.
                         Continue For
@@ -110,12 +110,12 @@ Public Class Form13
 
                 If Zaehler <= 0 Then
                     Label2.Text = Nothing
-                    _Ok = False
+                    Ok = False
                 End If
             End If
         End If
 
-        If Not _Ok Then
+        If Not Ok Then
             MessageBox.Show("Dieses Verzeichnis ist nicht vorhanden, leer oder es befinden sich keine " & _
             "Modell-Bilder im Ordner, die nicht zum Standard-Modell-Bestand gehören!", "Hinweis", _
             MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -135,79 +135,79 @@ Public Class Form13
         Form1.KatGr4 = Nothing
         Form1.KatGr5 = Nothing
         Form1.KatGr6 = Nothing
-        Dim _Pfad As String = ResuEx_ModellOrdner
-        Dim _LLV As Int16 = Len(_Pfad)
-        Dim _Z1 As Int16 = 1
-        Dim _Z2 As Int16
+        Dim Pfad As String = ResuEx_ModellOrdner
+        Dim PfadLaenge As Int16 = Len(Pfad)
+        Dim Z1 As Int16 = 1
+        Dim Z2 As Int16
 
         ' This finds the first "Katalog\". For example, "C:\R\Katalog\Autos\Pkw" gives KatGr1 =
-        ' "Autos" and KatGr2 = "Pkw". Without a match, _Z1 ends past the end and every KatGr stays
+        ' "Autos" and KatGr2 = "Pkw". Without a match, Z1 ends past the end and every KatGr stays
         ' Nothing.
-        Do While _Z1 <= _LLV
-            If Mid$(_Pfad, _Z1, 8) = "Katalog\" Then
-                _Z1 = _Z1 + 8
+        Do While Z1 <= PfadLaenge
+            If Mid$(Pfad, Z1, 8) = "Katalog\" Then
+                Z1 = Z1 + 8
                 Exit Do
             End If
-            _Z1 = _Z1 + 1
+            Z1 = Z1 + 1
         Loop
 
-        For _Z2 = _Z1 To Len(_Pfad)
-            If Mid$(_Pfad, _Z2, 1) = "\" Then
-                _Z1 = _Z2 + 1
+        For Z2 = Z1 To Len(Pfad)
+            If Mid$(Pfad, Z2, 1) = "\" Then
+                Z1 = Z2 + 1
                 Exit For
             Else
-                Form1.KatGr1 = Form1.KatGr1 & Mid$(_Pfad, _Z2, 1)
+                Form1.KatGr1 = Form1.KatGr1 & Mid$(Pfad, Z2, 1)
             End If
         Next
         ' Running past the end means the last segment has been read. At most six levels are
         ' stored; deeper ones are ignored.
-        If _Z2 > Len(_Pfad) Then Exit Sub
+        If Z2 > Len(Pfad) Then Exit Sub
 
-        For _Z2 = _Z1 To Len(_Pfad)
-            If Mid$(_Pfad, _Z2, 1) = "\" Then
-                _Z1 = _Z2 + 1
+        For Z2 = Z1 To Len(Pfad)
+            If Mid$(Pfad, Z2, 1) = "\" Then
+                Z1 = Z2 + 1
                 Exit For
             Else
-                Form1.KatGr2 = Form1.KatGr2 & Mid$(_Pfad, _Z2, 1)
+                Form1.KatGr2 = Form1.KatGr2 & Mid$(Pfad, Z2, 1)
             End If
         Next
-        If _Z2 > Len(_Pfad) Then Exit Sub
+        If Z2 > Len(Pfad) Then Exit Sub
 
-        For _Z2 = _Z1 To Len(_Pfad)
-            If Mid$(_Pfad, _Z2, 1) = "\" Then
-                _Z1 = _Z2 + 1
+        For Z2 = Z1 To Len(Pfad)
+            If Mid$(Pfad, Z2, 1) = "\" Then
+                Z1 = Z2 + 1
                 Exit For
             Else
-                Form1.KatGr3 = Form1.KatGr3 & Mid$(_Pfad, _Z2, 1)
+                Form1.KatGr3 = Form1.KatGr3 & Mid$(Pfad, Z2, 1)
             End If
         Next
-        If _Z2 > Len(_Pfad) Then Exit Sub
+        If Z2 > Len(Pfad) Then Exit Sub
 
-        For _Z2 = _Z1 To Len(_Pfad)
-            If Mid$(_Pfad, _Z2, 1) = "\" Then
-                _Z1 = _Z2 + 1
+        For Z2 = Z1 To Len(Pfad)
+            If Mid$(Pfad, Z2, 1) = "\" Then
+                Z1 = Z2 + 1
                 Exit For
             Else
-                Form1.KatGr4 = Form1.KatGr4 & Mid$(_Pfad, _Z2, 1)
+                Form1.KatGr4 = Form1.KatGr4 & Mid$(Pfad, Z2, 1)
             End If
         Next
-        If _Z2 > Len(_Pfad) Then Exit Sub
+        If Z2 > Len(Pfad) Then Exit Sub
 
-        For _Z2 = _Z1 To Len(_Pfad)
-            If Mid$(_Pfad, _Z2, 1) = "\" Then
-                _Z1 = _Z2 + 1
+        For Z2 = Z1 To Len(Pfad)
+            If Mid$(Pfad, Z2, 1) = "\" Then
+                Z1 = Z2 + 1
                 Exit For
             Else
-                Form1.KatGr5 = Form1.KatGr5 & Mid$(_Pfad, _Z2, 1)
+                Form1.KatGr5 = Form1.KatGr5 & Mid$(Pfad, Z2, 1)
             End If
         Next
-        If _Z2 > Len(_Pfad) Then Exit Sub
+        If Z2 > Len(Pfad) Then Exit Sub
 
-        For _Z2 = _Z1 To Len(_Pfad)
-            If Mid$(_Pfad, _Z2, 1) = "\" Then
+        For Z2 = Z1 To Len(Pfad)
+            If Mid$(Pfad, Z2, 1) = "\" Then
                 Exit For
             Else
-                Form1.KatGr6 = Form1.KatGr6 & Mid$(_Pfad, _Z2, 1)
+                Form1.KatGr6 = Form1.KatGr6 & Mid$(Pfad, Z2, 1)
             End If
         Next
 

@@ -114,10 +114,10 @@ Public Class Form16
         '--------------------------------------
         If System.IO.File.Exists(Pfad_ResuEx & "AusschlModelle.txt") Then
             ' One model name per line, trimmed; the list is read again at every form load.
-            Dim sw As System.IO.StreamReader
-            sw = System.IO.File.OpenText(Pfad_ResuEx & "AusschlModelle.txt")
-            Do While sw.Peek() > -1
-                AusschlSatz = sw.ReadLine
+            Dim sr As System.IO.StreamReader
+            sr = System.IO.File.OpenText(Pfad_ResuEx & "AusschlModelle.txt")
+            Do While sr.Peek() > -1
+                AusschlSatz = sr.ReadLine
                 DauAus_Modell(DauAus_Ind) = Trim(AusschlSatz)
                 DauAus_Ind = DauAus_Ind + 1
                 ' Growing as soon as the index passes the bound keeps one free slot at DauAus_Ind.
@@ -127,7 +127,7 @@ Public Class Form16
                     ReDim Preserve DauAus_Modell(DauAus_Dim)
                 End If
             Loop
-            sw.Close()
+            sr.Close()
         End If
 
         ' Button anpassen
@@ -141,7 +141,7 @@ Public Class Form16
     ''' <summary>
     ''' Every way of closing the form sets KzAbbruch.
     ''' </summary>
-    Private Sub Form12_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form16_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         KzAbbruch = True
         Call P99_ProgrammEnde()
         Me.Close()
