@@ -306,11 +306,11 @@ Test20:
 
     Private Sub P03_ModellTabelleAnlegenReUp()
         'EEP-Modelle-ReUp erfassen
-        Dim Datei As String, Biname As String, Bianam As String
+        Dim Datei As String, Bianam As String
         Dim verzErg As IO.DirectoryInfo
-        Dim Datien As IO.FileInfo()
+        Dim Dateien As IO.FileInfo()
         Dim WV As Boolean = Nothing, mi As Long
-        Datien = Nothing : Biname = Nothing : Bianam = Nothing
+        Dateien = Nothing : Bianam = Nothing
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -325,20 +325,20 @@ Test0:
         ' alle Files einlesen
         verzErg = New System.IO.DirectoryInfo(Pfad_EEP_Unp & EEP_ReUpOrdner(mi))
         Try
-            Datien = verzErg.GetFiles()
+            Dateien = verzErg.GetFiles()
         Catch excep As Exception
             GoTo Test2
         End Try
-        If Datien.Length = 0 Then GoTo Test1
+        If Dateien.Length = 0 Then GoTo Test1
         x = 0
 Test5:
         Try
-            Datei = Datien(x).Name
+            Datei = Dateien(x).Name
         Catch excp As Exception
             GoTo Test1
         End Try
         ' nur .3dm - Files
-        If Datien(x).Extension <> ".3dm" Then GoTo Test1
+        If Dateien(x).Extension <> ".3dm" Then GoTo Test1
         ' The extension compare above is case-sensitive, so ".3DM" files are skipped. The name is
         ' everything before the first ".3dm", e.g. "Lok_V200.3dm" gives "Lok_V200".
         Bianam = Nothing
@@ -374,7 +374,7 @@ Test10:
         EEPModell_Ind = EEPModell_Ind + 1
 Test1:
         x = x + 1
-        If x < Datien.Length Then GoTo Test5
+        If x < Dateien.Length Then GoTo Test5
 Test2:
         mi = mi + 1
         If mi < EEP_ReUpInd Then GoTo Test0
@@ -384,11 +384,11 @@ Test2:
     End Sub
     Private Sub P04_ModellTabelleAnlegenRess()
         'EEP-Modelle-Ressourcen erfassen
-        Dim Datei As String, Biname As String, Bianam As String
+        Dim Datei As String, Bianam As String
         Dim verzErg As IO.DirectoryInfo
-        Dim Datien As IO.FileInfo()
+        Dim Dateien As IO.FileInfo()
         Dim WV As Boolean = Nothing, n As Byte, y As Short, x As Short
-        Datien = Nothing : Biname = Nothing : Bianam = Nothing : y = 0
+        Dateien = Nothing : Bianam = Nothing : y = 0
 
 Test5:
         ProgressBar1.Value = Math.Max(0, EEP_ReUpInd - 1 + y)
@@ -396,20 +396,20 @@ Test5:
         ' alle Files einlesen
         verzErg = New System.IO.DirectoryInfo(Pfad_EEP & EEP_RessOrdner(y))
         Try
-            Datien = verzErg.GetFiles()
+            Dateien = verzErg.GetFiles()
         Catch excep As Exception
             GoTo Test16
         End Try
-        If Datien.Length = 0 Then GoTo Test16
+        If Dateien.Length = 0 Then GoTo Test16
         x = 0
 Test6:
         Try
-            Datei = Datien(x).Name
+            Datei = Dateien(x).Name
         Catch excp As Exception
             GoTo Test15
         End Try
         ' nur .3dm - Files
-        If Datien(x).Extension <> ".3dm" Then GoTo Test15
+        If Dateien(x).Extension <> ".3dm" Then GoTo Test15
         Bianam = Nothing
         For n = 1 To Len(Datei)
             If Mid(Datei, n, 4) = ".3dm" Then
@@ -441,7 +441,7 @@ Test30:
         EEPModell_Ind = EEPModell_Ind + 1
 Test15:
         x = x + 1
-        If x < Datien.Length Then GoTo Test6
+        If x < Dateien.Length Then GoTo Test6
 
 Test16:
         y = y + 1
