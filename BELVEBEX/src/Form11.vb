@@ -15,7 +15,7 @@ Public Class Form11
     ''' The standard GDI raster code that makes BitBlt copy the source pixels unchanged into the
     ''' destination.
     ''' </summary>
-    Friend Const SRCCOPY As Integer = 13369376
+    Friend Const SRCCOPY As Integer = &HCC0020
     ''' <summary>
     ''' Set by P01 and P02 when the file dialog is not confirmed with OK, so the button handlers
     ''' leave the buttons unchanged.
