@@ -737,9 +737,9 @@ Public Class C1
         BldTab_Dim = 4000
         '
         If FU = "G" Then
-            Form16.ProgressBar1.Maximum = 164
+            Form16.ProgressBar1.Maximum = UBound(Pfad_Katalog)
         End If
-        For x = 0 To 164
+        For x = 0 To UBound(Pfad_Katalog)
             If FU = "G" Then
                 Form16.ProgressBar1.Value = x
                 Form16.GroupBox1.BringToFront()         ' visible is not enough

@@ -1031,7 +1031,7 @@ Fehler: BildBetr = "Dieses Verzeichnis ist nicht vorhanden, leer, oder es befind
 
         ' Only an exact match, after trimming and case-sensitive, with one of the 165 catalogue
         ' leaf paths clears KzFehler.
-        For Zaehler1 = 0 To 164
+        For Zaehler1 = 0 To UBound(C1.Pfad_Katalog)
 
             If Strings.Trim(KatVergl) = Strings.Trim(C1.Pfad_Katalog(Zaehler1)) Then
                 KzFehler = False
