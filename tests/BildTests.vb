@@ -146,36 +146,44 @@ Public Class BildTests
     Public Sub Form11_Modellwahl_fuehrt_mit_dem_Modellnamen_zu_Form10_und_fuegt_unter_dem_Ini_Namen_ein()
         Umgebung.Anlegen()
         Dim Fenster As Form1 = Startfenster()
-        Using d As New Dialoge
-            d.Antworte("Form11", Sub(f)
-                                     Dim Auswahl As Form11 = CType(f, Form11)
-                                     d.Antworte("DialogForm", Dateiwahl(EEP("Resourcen/Immobilien/Bahnhof_Nord.3dm")))
-                                     Auswahl.Button3.PerformClick()
-                                     Assert.Equal("Bahnhof_Nord", Auswahl.Label5.Text)
-                                     Auswahl.Button1.PerformClick()
-                                     ' The time before a user's click: Form11 repaints where the file dialog stood.
-                                     Dim Bis As Date = Now.AddMilliseconds(500)
-                                     Do While Now < Bis
-                                         Application.DoEvents()
-                                         Threading.Thread.Sleep(10)
-                                     Loop
-                                     Auswahl.Button5.PerformClick()
-                                     Auswahl.Button2.PerformClick()
-                                 End Sub)
-            d.Antworte("Form10", Sub(f)
-                                     Dim Bearbeitung As Form10 = CType(f, Form10)
-                                     Assert.Equal("Bahnhof Nord", Bearbeitung.Label1.Text)
-                                     Dim Immobilien As TreeNode = Bearbeitung.TreeView1.Nodes(3)
-                                     Bearbeitung.TreeView1.SelectedNode = Immobilien.Nodes(0).Nodes(1).Nodes(0)
-                                     Bearbeitung.Button4.PerformClick()
-                                     Bearbeitung.Button5.PerformClick()
-                                 End Sub)
-            Klick(Fenster.Button3)
-        End Using
-        Assert.Equal("Bahnhof_Nord", EEP_ModellName)
-        ' A second point inside the preview, so that another window's pixels in the capture fail.
-        For Each Abstand As Integer In {5, 90}
-            Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog("Immobilien\Sommer\Verkehr\Bahnhofsanlagen"), "Bahnhof Nord.png"), Abstand))
+        ' Ls_Hp01's ini name "Lichtsignal Hp0/1" holds a "/", so its picture is named after the model.
+        For Each Fall In {New With {.Unp = False, .Modell = "Resourcen/Immobilien/Bahnhof_Nord.3dm", .IniName = "Bahnhof Nord", .Ordner = {3, 0, 1, 0}, .Blatt = "Immobilien\Sommer\Verkehr\Bahnhofsanlagen", .Bild = "Bahnhof Nord.png"},
+                          New With {.Unp = True, .Modell = "Resourcen.Unp/Signale/Ls_Hp01.3dm", .IniName = "Lichtsignal Hp0/1", .Ordner = {0, 6}, .Blatt = "Signale\Lichtsignale", .Bild = "Ls_Hp01.png"}}
+            Using d As New Dialoge
+                d.Antworte("Form11", Sub(f)
+                                         Dim Auswahl As Form11 = CType(f, Form11)
+                                         d.Antworte("DialogForm", Dateiwahl(EEP(Fall.Modell)))
+                                         If Fall.Unp Then Auswahl.Button4.PerformClick() Else Auswahl.Button3.PerformClick()
+                                         Assert.Equal(Path.GetFileNameWithoutExtension(Fall.Modell), Auswahl.Label5.Text)
+                                         Auswahl.Button1.PerformClick()
+                                         ' The time before a user's click: Form11 repaints where the file dialog stood.
+                                         Dim Bis As Date = Now.AddMilliseconds(500)
+                                         Do While Now < Bis
+                                             Application.DoEvents()
+                                             Threading.Thread.Sleep(10)
+                                         Loop
+                                         Auswahl.Button5.PerformClick()
+                                         Auswahl.Button2.PerformClick()
+                                     End Sub)
+                d.Antworte("Form10", Sub(f)
+                                         Dim Bearbeitung As Form10 = CType(f, Form10)
+                                         Assert.Equal(Fall.IniName, Bearbeitung.Label1.Text)
+                                         Dim Ziel As TreeNode = Bearbeitung.TreeView1.Nodes(Fall.Ordner(0))
+                                         For Each Nr As Integer In Fall.Ordner.Skip(1)
+                                             Ziel = Ziel.Nodes(Nr)
+                                         Next
+                                         Bearbeitung.TreeView1.SelectedNode = Ziel
+                                         Bearbeitung.Button4.PerformClick()
+                                         Assert.Equal("... ist eingefügt", Bearbeitung.Label2.Text)
+                                         Bearbeitung.Button5.PerformClick()
+                                     End Sub)
+                Klick(Fenster.Button3)
+            End Using
+            Assert.Equal(Path.GetFileNameWithoutExtension(Fall.Modell), EEP_ModellName)
+            ' A second point inside the preview, so that another window's pixels in the capture fail.
+            For Each Abstand As Integer In {5, 90}
+                Assert.Equal(Color.LightGray.ToArgb(), Ecke(Path.Combine(Katalog(Fall.Blatt), Fall.Bild), Abstand))
+            Next
         Next
     End Sub
 

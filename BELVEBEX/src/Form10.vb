@@ -265,7 +265,7 @@ Datenübertragung_abgeschlossen:
                     System.Windows.Forms.MessageBox.Show("Vor dem Einfügen eines Bildes muss der Ziel-Ordner gewählt sein!", "Hinweis", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error, System.Windows.Forms.MessageBoxDefaultButton.Button1)
                     Exit Sub
                 End If
-                DSNameQ = Pfad_ResuEx & "Katalog\" & ZielPfad & "\" & EEP_IniName
+                DSNameQ = Pfad_ResuEx & "Katalog\" & ZielPfad & "\" & Form19.P03_BildName(EEP_IniName, BiNa)
                 DSPfadZ = Pfad_ResuEx & "Katalog\" & ZielPfad
         End Select
         Call P02_EinzelBildEinfügen(DSNameQ, DSPfadZ)

@@ -124,7 +124,7 @@ Ende:
     ''' Form12's rule: the ini name, unless it holds a character with code 33-47, 58-64 or 91-94;
     ''' then the model name.
     ''' </summary>
-    Private Function P03_BildName(ByVal IniName As String, ByVal Modell As String) As String
+    Friend Shared Function P03_BildName(ByVal IniName As String, ByVal Modell As String) As String
         Dim Bi As Integer
         Dim AscWert As Integer
         If IniName = Nothing Then Return Modell
