@@ -147,8 +147,8 @@ Public Class BildTests
         Umgebung.Anlegen()
         Dim Fenster As Form1 = Startfenster()
         ' Ls_Hp01's ini name "Lichtsignal Hp0/1" holds a "/", so its picture is named after the model.
-        For Each Fall In {New With {.Unp = False, .Modell = "Resourcen/Immobilien/Bahnhof_Nord.3dm", .IniName = "Bahnhof Nord", .Ordner = {3, 0, 1, 0}, .Blatt = "Immobilien\Sommer\Verkehr\Bahnhofsanlagen", .Bild = "Bahnhof Nord.png"},
-                          New With {.Unp = True, .Modell = "Resourcen.Unp/Signale/Ls_Hp01.3dm", .IniName = "Lichtsignal Hp0/1", .Ordner = {0, 6}, .Blatt = "Signale\Lichtsignale", .Bild = "Ls_Hp01.png"}}
+        For Each Fall In {New With {.Unp = False, .Modell = "Resourcen/Immobilien/Bahnhof_Nord.3dm", .IniName = "Bahnhof Nord", .Blatt = "Immobilien\Sommer\Verkehr\Bahnhofsanlagen", .Bild = "Bahnhof Nord.png"},
+                          New With {.Unp = True, .Modell = "Resourcen.Unp/Signale/Ls_Hp01.3dm", .IniName = "Lichtsignal Hp0/1", .Blatt = "Signale\Lichtsignale", .Bild = "Ls_Hp01.png"}}
             Using d As New Dialoge
                 d.Antworte("Form11", Sub(f)
                                          Dim Auswahl As Form11 = CType(f, Form11)
@@ -168,9 +168,9 @@ Public Class BildTests
                 d.Antworte("Form10", Sub(f)
                                          Dim Bearbeitung As Form10 = CType(f, Form10)
                                          Assert.Equal(Fall.IniName, Bearbeitung.Label1.Text)
-                                         Dim Ziel As TreeNode = Bearbeitung.TreeView1.Nodes(Fall.Ordner(0))
-                                         For Each Nr As Integer In Fall.Ordner.Skip(1)
-                                             Ziel = Ziel.Nodes(Nr)
+                                         Dim Ziel As TreeNode = Nothing
+                                         For Each Teil As String In Fall.Blatt.Split("\"c)
+                                             Ziel = If(Ziel Is Nothing, Bearbeitung.TreeView1.Nodes, Ziel.Nodes).Cast(Of TreeNode)().First(Function(k) k.Text = Teil)
                                          Next
                                          Bearbeitung.TreeView1.SelectedNode = Ziel
                                          Bearbeitung.Button4.PerformClick()
